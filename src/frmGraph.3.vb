@@ -107,7 +107,7 @@ Partial Public Class frmGraph
         btnClose.Text = CStr(LanguageItemList(329))         '閉じる
         ' Only English replaces the legend images. Other languages keep the images set on the
         ' form.
-        If LanguageType.Equals(CInt(LanguageTypes.English)) = True Then
+        If LanguageType.Equals(CInt(clsLanguage.LanguageKind.English_US)) = True Then
             Me.lblHanreiKiso.Image = My.Resources.graph_stc
             Me.lblHanreiDenatu.Image = My.Resources.graph_volt
             Me.lblHanreiDenryu.Image = My.Resources.graph_current
@@ -254,7 +254,7 @@ Partial Public Class frmGraph
         ' Only Japanese and English open a dialog. With any other language DRet stays Cancel and
         ' nothing is searched.
         Select Case LanguageType
-            Case LanguageTypes.Japanese
+            Case clsLanguage.LanguageKind.Japanese
                 ' The dialog opens 65 pixels right of and below this form's top-left corner.
                 fKokyaku.pbTop = Me.Top + 65
                 fKokyaku.pbLeft = Me.Left + 65
@@ -262,7 +262,7 @@ Partial Public Class frmGraph
                 DRet = fKokyaku.DialogResult
                 sKokyakuName = fKokyaku.sKokyakuName
                 sKokyakuCode = fKokyaku.sKokyakuCode
-            Case LanguageTypes.English
+            Case clsLanguage.LanguageKind.English_US
                 fKokyakuEN.pbTop = Me.Top + 65
                 fKokyakuEN.pbLeft = Me.Left + 65
                 fKokyakuEN.ShowDialog()

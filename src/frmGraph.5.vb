@@ -328,7 +328,7 @@ END_PROC:
             ' stays.
             For Each p As System.Drawing.Printing.PaperSize In PrtDoc.PrinterSettings.PaperSizes
 
-                If clsLanguage.LanguageType.Equals(clsDefine.LANGUAGE.ENGLISH) Then
+                If clsLanguage.LanguageType.Equals(CInt(clsLanguage.LanguageKind.English_US)) Then
                     If p.Kind = Printing.PaperKind.Letter Then
                         PrtDoc.DefaultPageSettings.PaperSize = p
                         Exit For
