@@ -1,0 +1,74 @@
+' Test helpers: the program's folders as it finds them, and answers to the dialogs it opens.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module TestEnv
+    ''' <summary>The folder above the running exe's folder, where the program keeps LANGUAGE, DATA, CSV, UNKNOWN and STC.</summary>
+    Public ReadOnly Property Root As String
+        Get
+            Return Path.GetFullPath(Path.Combine(Application.StartupPath, "..")) & Path.DirectorySeparatorChar
+        End Get
+    End Property
+
+    ''' <summary>Empties the program's folders and puts the given language file in place as Language.def.</summary>
+    Public Sub Reset(Optional ByVal language As String = "ja")
+        For Each d In {"LANGUAGE", "DATA", "CSV", "UNKNOWN", "STC"}
+            If Directory.Exists(Root & d) Then Directory.Delete(Root & d, True)
+        Next
+        Directory.CreateDirectory(Root & "LANGUAGE")
+        Dim here = Path.GetDirectoryName(New Uri(GetType(TestEnv).Assembly.CodeBase).LocalPath)
+        For Each f In {"Language.ja", "Language.en-us"}
+            File.Copy(Path.Combine(here, f), Root & "LANGUAGE/" & f)
+        Next
+        File.Copy(Root & "LANGUAGE/Language." & language, Root & "LANGUAGE/Language.def")
+        Global.StringTracerPC.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>Writes a DATA table as the program keeps it: UTF-8, every field quoted, a trailing comma.</summary>
+    Public Sub WriteTable(ByVal name As String, ByVal ParamArray rows()() As String)
+        Directory.CreateDirectory(Root & "DATA")
+        File.WriteAllLines(Root & "DATA/" & name, rows.Select(Function(r) String.Join(",", r.Select(Function(v) """" & v & """")) & ","))
+    End Sub
+End Module
+
+''' <summary>
+''' Answers, in order, each window the code opens while it runs (a dialog or a message box); a
+''' window with no answer left is closed, and the text of every message box is kept in Messages.
+''' </summary>
+Public Class DialogDriver
+    Implements IDisposable
+
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly answers As New Queue(Of Action(Of Form))
+    Private ReadOnly seen As New HashSet(Of Form)
+    Private WithEvents tmr As New Timer With {.Interval = 50}
+
+    Public Sub New(ByVal ParamArray answers() As Action(Of Form))
+        For Each f As Form In Application.OpenForms
+            seen.Add(f)
+        Next
+        For Each a In answers
+            Me.answers.Enqueue(a)
+        Next
+        tmr.Start()
+    End Sub
+
+    Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If seen.Contains(f) OrElse Not f.Visible Then Continue For
+            seen.Add(f)
+            Dim msg = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If msg IsNot Nothing Then
+                Messages.Add(CStr(msg.GetValue(f)))
+                f.Close()
+            ElseIf answers.Count > 0 Then
+                answers.Dequeue()(f)
+            Else
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tmr.Dispose()
+    End Sub
+End Class
