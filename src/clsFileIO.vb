@@ -42,8 +42,9 @@ Public Class clsFileIO
         pfGetDirs = False
         Try
             ' AllDirectories searches the whole tree, not just direct children. sDirOut is
-            ' left unchanged on failure.
-            Dim sResult As String() = System.IO.Directory.GetDirectories(sDir, sWildCard, IO.SearchOption.AllDirectories)
+            ' left unchanged on failure. The path is searched without its trailing "\", so that
+            ' each result is the path, one separator and the name, as callers cut it.
+            Dim sResult As String() = System.IO.Directory.GetDirectories(sDir.TrimEnd("\"c), sWildCard, IO.SearchOption.AllDirectories)
             sDirOut = sResult
             pfGetDirs = True
 
@@ -173,8 +174,8 @@ Public Class clsFileIO
         pfGetFiles = False
         Try
             ' The search covers the whole tree below sDir. sFileOut is left unchanged on
-            ' failure.
-            Dim sResult As String() = System.IO.Directory.GetFiles(sDir, sWildCard, IO.SearchOption.AllDirectories)
+            ' failure. As in pfGetDirs, the path is searched without its trailing "\".
+            Dim sResult As String() = System.IO.Directory.GetFiles(sDir.TrimEnd("\"c), sWildCard, IO.SearchOption.AllDirectories)
             sFileOut = sResult
             pfGetFiles = True
 

@@ -408,6 +408,8 @@ EndOfSub:
                 If objFIO.pfMakeDir(sOutPath) Then
                     If objFIO.pfCopyFile(sInFile, sOutFile, False) = True Then
                         SaveCsvData = True
+                        'データ処理
+                        iInputResult = iInputResult Or ENUM_DATA_COPY_TYPE.CopyData
                     Else
                         Exit Function
                     End If
@@ -458,6 +460,8 @@ EndOfPF:
                 If objFIO.pfMakeDir(sUnkouwPath) = True Then
                     If objFIO.pfCopyFile(sInFile, sOutFile, False) = True Then
                         SaveCsvDataUnkouw = True
+                        'データ処理
+                        iInputResult = iInputResult Or ENUM_DATA_COPY_TYPE.CopyData
                     Else
                         GoTo EndOfPF
                     End If
