@@ -589,13 +589,16 @@ Public Class clsDataAccess
         Dim sKokyakuData As New KOKYAKU
 
         ' Candidates are all entries with the same sSyubetu as tKihon, except the base entry
-        ' itself.
+        ' itself; with chkKokyaku ticked, only the base customer's entries.
         For i = 0 To sArrSokutei.Count - 1
             sKeisoku_data = CType(sArrSokutei(i), KEISOKU_DATA)
             syori = False
             ''客先
             If tKihon.sSyubetu = sKeisoku_data.sSyubetu Then
                 syori = True
+            End If
+            If chkKokyaku.Checked And sKeisoku_data.sCode <> tKihon.sKokyakuCode Then
+                syori = False
             End If
 
             ' Runs after the type test, so the base entry is dropped even though its type matches.

@@ -229,7 +229,7 @@ Public Class frmDataHosyu
         If DlogRes = Windows.Forms.DialogResult.OK AndAlso Not sKokyakuName.Trim = String.Empty Then
             Me.lblKokyakuName.Text = sKokyakuName    '顧客名をラベルに設定
             Me.lblKokyakuCode.Text = sKokyakuCode    '顧客番号をラベルに設定
-            uKokyaku.sKokyakuNo = Me.lblKokyakuName.Text
+            uKokyaku.sKokyakuNo = Me.lblKokyakuCode.Text
             ' The labels already hold the new customer, so when the lookup fails the selection
             ' stays and only the message differs.
             If Not clsDat.GetKokyakuInfo(uKokyaku, frmMain.sArrKokyaku) Then   'アドレス帳の顧客番号を検索

@@ -31,18 +31,21 @@ Public Module TestEnv
 End Module
 
 ''' <summary>
-''' Answers, in order, each window the code opens while it runs (a dialog or a message box); a
+''' Answers, in order, each modal window the code opens while it runs (a dialog or a message box); a
 ''' window with no answer left is closed, and the text of every message box is kept in Messages.
+''' A message box is answered with its first button (Yes, OK) while Confirm is set, else closed.
 ''' </summary>
 Public Class DialogDriver
     Implements IDisposable
 
     Public ReadOnly Messages As New List(Of String)
-    Private ReadOnly answers As New Queue(Of Action(Of Form))
+    Public Confirm As Boolean
+    Private ReadOnly answers As New Queue(Of [Delegate])
     Private ReadOnly seen As New HashSet(Of Form)
     Private WithEvents tmr As New Timer With {.Interval = 50}
 
-    Public Sub New(ByVal ParamArray answers() As Action(Of Form))
+    ''' <param name="answers">Each an Action(Of T) for the form type T it expects.</param>
+    Public Sub New(ByVal ParamArray answers() As [Delegate])
         For Each f As Form In Application.OpenForms
             seen.Add(f)
         Next
@@ -54,14 +57,14 @@ Public Class DialogDriver
 
     Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If seen.Contains(f) OrElse Not f.Visible Then Continue For
+            If seen.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
             seen.Add(f)
             Dim msg = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If msg IsNot Nothing Then
                 Messages.Add(CStr(msg.GetValue(f)))
-                f.Close()
+                If Confirm Then f.Controls.OfType(Of Button)().First().PerformClick() Else f.Close()
             ElseIf answers.Count > 0 Then
-                answers.Dequeue()(f)
+                answers.Dequeue().DynamicInvoke(f)
             Else
                 f.Close()
             End If
