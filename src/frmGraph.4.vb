@@ -362,9 +362,9 @@ DispHikakuIchiran_exit:
 
         'CSVデータからレビュー
         Select Case SelData.sSyubetu
-            ' The review goes to column 7 for AA/VV/AV and to column 8 for P1/P2. Other kinds
+            ' The review goes to column 7 for AA/VV/VA and to column 8 for P1/P2. Other kinds
             ' leave both columns as cleared above.
-            Case "AA", "VV", "AV"
+            Case "AA", "VV", "VA"
                 '20-1-4 列数拡大に伴う列番号移動
                 GridSyousai(7, nLine).Value = CsvData.Header2(6)
             Case "P1", "P2"

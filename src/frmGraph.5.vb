@@ -84,8 +84,8 @@ Partial Public Class frmGraph
                 dCap.dX_MAX = 0
                 dCap.dY_MIN = 99999.9
                 dCap.dY_MAX = 0
-                dCap.dY_MIN = 99999.9
-                dCap.dY_MAX = 0
+                dCap.dY2_MIN = 99999.9
+                dCap.dY2_MAX = 0
 
                 '表示パラメータの設定
                 GraPara_P1 = New clsDefine.GRAPARA_P1
