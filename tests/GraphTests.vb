@@ -1,17 +1,20 @@
 Imports C1.Win.C1Chart
 
 Public Class GraphTests
-    ' One customer (panel PNL-1) with a VA file (ST1-ST3, one blank current cell), a P1 file at
-    ' 1000 W/m2 and 25 ℃ and a P1 file at 800 W/m2 and 45 ℃ (ST1 and ST2, ST2 with twice the current).
+    ' A customer (panel PNL-1) with a VA file (ST1-ST3, one blank current cell), a P1 file at
+    ' 1000 W/m2 and 25 ℃ and a P1 file at 800 W/m2 and 45 ℃ (ST1 and ST2, ST2 with twice the current);
+    ' another customer's P1 measurement is registered too.
     Private Shared Sub WriteMeasurements()
         TestEnv.Reset()
-        TestEnv.WriteTable("USER.CSV", {"00000001", "青空太陽", "ｱｵｿﾗ", "", "", "", "", "", "", "0001", "PNL-1", "", "20240101", "20240101"})
+        TestEnv.WriteTable("USER.CSV", {"00000001", "青空太陽", "ｱｵｿﾗ", "", "", "", "", "", "", "0001", "PNL-1", "", "20240101", "20240101"},
+                                       {"00000002", "川田", "ｶﾜﾀﾞ", "", "", "", "", "", "", "0001", "PNL-1", "", "20240101", "20240101"})
         TestEnv.WriteTable("MAKER.CSV", {"0001", "メーカーA"})
         TestEnv.WriteTable("PANEL.CSV", {"PNL-1", "0001", "0.01", "-0.5", "1", "0.01"})
         TestEnv.WriteTable("DATA.CSV",
             {"00000001", "20240509", "1000VA01.CSV", "VA"},
             {"00000001", "20240510", "1200P101.CSV", "P1"},
-            {"00000001", "20240511", "1200P102.CSV", "P1"})
+            {"00000001", "20240511", "1200P102.CSV", "P1"},
+            {"00000002", "20240512", "0900P101.CSV", "P1"})
         WriteCsv("20240509", "1000VA01.CSV", "ストリング電圧測定,ストリング電流測定", "日射量,850,温度,45,天気,晴",
                  ",ST1,,,ST2,,,ST3,,,,,,,", "時刻,V,A,W,V,A,W,V,A,W,,,,,",
                  "2024/05/09 10:00:00,300,8,2400,301,7,2107,302,6,1812,,,,,",
@@ -153,6 +156,19 @@ Public Class GraphTests
             g.btnGraphDisp.PerformClick()
             Assert.Equal(Lines()(475), g.lblMsg.Text)
             Assert.False(g.grpKihonData.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomerTickKeepsOnlyTheBaseCustomersComparisonCandidates()
+        WriteMeasurements()
+        Using g = OpenGraphScreen()
+            g.chkHikaku.Checked = True
+            DoubleClickFile(g.GridKihon, "1200P101.CSV")
+            Assert.Equal(2, g.GridHikaku.RowCount)
+            g.chkKokyaku.Checked = True
+            DoubleClickFile(g.GridKihon, "1200P101.CSV")
+            Assert.Equal({"1200P102.CSV"}, g.GridHikaku.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(6).Value)))
         End Using
     End Sub
 End Class
