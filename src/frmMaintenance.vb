@@ -8,6 +8,7 @@ Public Class frmMaintenance
 
     Private sArrKokyaku As New ArrayList
     Private sArrPanel As New ArrayList
+    Private sArrPanelKok As New ArrayList
 
     ''' <summary>
     ''' Shared by every maker combo and by the maker list. Each fill clears and reloads it, so a
@@ -342,10 +343,8 @@ Public Class frmMaintenance
     End Sub
 
     ''' <summary>
-    ''' Fills cmbKatasiki with the models of the chosen maker. It also refills the form-wide
-    ''' sArrPanel, so afterwards item n of cmbKatasiki matches entry n of sArrPanel. The panel tab's
-    ''' maker combo refills the same list, so whichever combo was filled last decides what the
-    ''' indexes mean.
+    ''' Fills cmbKatasiki with the models of the chosen maker. It also refills sArrPanelKok, so
+    ''' afterwards item n of cmbKatasiki matches entry n of sArrPanelKok.
     ''' </summary>
     Private Sub cmbMaker_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbMaker.SelectedIndexChanged
         Dim jClsDA As New clsDataAccess
@@ -365,12 +364,12 @@ Public Class frmMaintenance
 
             jstrMakerCode = Me.sArrMakerName.Item(Me.cmbMaker.SelectedIndex).PanelMakerCD
 
-            Me.sArrPanel.Clear()
-            If jClsDA.GetPanelInfo(jstrMakerCode, Me.sArrPanel, frmMain.sArrPanel) Then
+            Me.sArrPanelKok.Clear()
+            If jClsDA.GetPanelInfo(jstrMakerCode, Me.sArrPanelKok, frmMain.sArrPanel) Then
 
-                For jIntCount = 0 To Me.sArrPanel.Count - 1
+                For jIntCount = 0 To Me.sArrPanelKok.Count - 1
 
-                    jtblPanel = Me.sArrPanel.Item(jIntCount)
+                    jtblPanel = Me.sArrPanelKok.Item(jIntCount)
 
                     Me.cmbKatasiki.Items.Add(jtblPanel.sPanelKata)
 
@@ -392,10 +391,10 @@ Public Class frmMaintenance
         Dim jtblPanel As PANEL
 
         jintSelIndex = Me.cmbKatasiki.SelectedIndex
-        ' Keeps the index within sArrPanel. Each box is filled only when fTanraku is zero or more.
-        If Not jintSelIndex > Me.sArrPanel.Count - 1 Then
+        ' Keeps the index within sArrPanelKok. Each box is filled only when fTanraku is zero or more.
+        If Not jintSelIndex > Me.sArrPanelKok.Count - 1 Then
 
-            jtblPanel = Me.sArrPanel.Item(jintSelIndex)
+            jtblPanel = Me.sArrPanelKok.Item(jintSelIndex)
 
             If jtblPanel.fTanraku >= 0 Then
                 Me.txtTanrakuKok.Text = jtblPanel.fTanraku
