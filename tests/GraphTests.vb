@@ -171,4 +171,22 @@ Public Class GraphTests
             Assert.Equal({"1200P102.CSV"}, g.GridHikaku.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(6).Value)))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub MeasurementsAreListedByTheDatePickedInTheCalendar()
+        WriteMeasurements()
+        Using g As New frmGraph
+            g.Show()
+            Using New DialogDriver(Sub(c As dlgCalendar)
+                                       For i = 1 To (Today.Year - 2024) * 12 + Today.Month - 5
+                                           c.btnBefore.PerformClick()
+                                       Next
+                                       c.GridCalendar.CurrentCell = c.GridCalendar.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).First(Function(cell) Equals(cell.Tag, 10))
+                                       c.OK_Button.PerformClick()
+                                   End Sub)
+                g.btnKeisokuShow.PerformClick()
+            End Using
+            Assert.Equal({"1200P101.CSV"}, g.GridKihon.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(6).Value)))
+        End Using
+    End Sub
 End Class
