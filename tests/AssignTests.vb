@@ -1,8 +1,4 @@
 Public Class AssignTests
-    Private Shared Function Lines() As String()
-        Return File.ReadAllLines(TestEnv.Root & "LANGUAGE/Language.def")
-    End Function
-
     <Fact>
     Public Sub UnassignedFileIsAssignedThenReleased()
         TestEnv.Reset()

@@ -1,10 +1,6 @@
 Public Class BackupTests
     Private ReadOnly sBackupDir As String = Path.Combine(Path.GetTempPath(), "stpc-backup")
 
-    Private Shared Function Lines() As String()
-        Return File.ReadAllLines(TestEnv.Root & "LANGUAGE/Language.def")
-    End Function
-
     <Fact>
     Public Sub BackupThenRestoreThenReset()
         TestEnv.Reset()

@@ -1,10 +1,6 @@
 Public Class CardWriteTests
     Private ReadOnly sCard As String = Path.Combine(Path.GetTempPath(), "stpc-outcard") & "/"
 
-    Private Shared Function Lines() As String()
-        Return File.ReadAllLines(TestEnv.Root & "LANGUAGE/Language.def")
-    End Function
-
     <Fact>
     Public Sub CustomersFilesAreListedAndWrittenToTheCard()
         TestEnv.Reset()

@@ -1,8 +1,4 @@
 Public Class DataHosyuTests
-    Private Shared Function Lines() As String()
-        Return File.ReadAllLines(TestEnv.Root & "LANGUAGE/Language.def")
-    End Function
-
     <Fact>
     Public Sub CustomersMeasurementIsPickedListedAndDeleted()
         TestEnv.Reset()

@@ -68,10 +68,6 @@ Public Class GraphTests
         Return g.CChart.ChartGroups(iGroup).ChartData.SeriesList.lstSeries
     End Function
 
-    Private Shared Function Lines() As String()
-        Return File.ReadAllLines(TestEnv.Root & "LANGUAGE/Language.def")
-    End Function
-
     <Fact>
     Public Sub VaFileDrawsOneLineForEachTickedStringAndQuantity()
         WriteMeasurements()

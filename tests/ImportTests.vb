@@ -1,10 +1,6 @@
 Public Class ImportTests
     Private ReadOnly sCard As String = Path.Combine(Path.GetTempPath(), "stpc-card") & "/"
 
-    Private Shared Function Lines() As String()
-        Return File.ReadAllLines(TestEnv.Root & "LANGUAGE/Language.def")
-    End Function
-
     <Fact>
     Public Sub CardFilesAreListedImportedAndLeftUnassigned()
         TestEnv.Reset()

@@ -1,8 +1,4 @@
 Public Class MaintenanceTests
-    Private Shared Function Lines() As String()
-        Return File.ReadAllLines(TestEnv.Root & "LANGUAGE/Language.def")
-    End Function
-
     Private Shared Function Table(ByVal name As String) As String()
         Return File.ReadAllLines(TestEnv.Root & "DATA/" & name)
     End Function

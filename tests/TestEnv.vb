@@ -23,6 +23,11 @@ Public Module TestEnv
         Global.StringTracerPC.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>The texts of the language file in use, a line each as LanguageItemList holds them.</summary>
+    Public Function Lines() As String()
+        Return File.ReadAllLines(Root & "LANGUAGE/Language.def")
+    End Function
+
     ''' <summary>Writes a DATA table as the program keeps it: UTF-8, every field quoted, a trailing comma.</summary>
     Public Sub WriteTable(ByVal name As String, ByVal ParamArray rows()() As String)
         Directory.CreateDirectory(Root & "DATA")
