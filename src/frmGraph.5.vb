@@ -64,9 +64,9 @@ Partial Public Class frmGraph
                     GoTo END_PROC
                 End If
 
-                ' With more than one day index the date of the current day's first record is
-                ' shown, and the graph is drawn in continuous mode.
-                If Me.pMAXDAY > 1 Then
+                ' With two days or more (pMAXDAY is the last day's index) the date of the current
+                ' day's first record is shown, and the graph is drawn in continuous mode.
+                If Me.pMAXDAY > 0 Then
                     '連続データの場合、最初に表示されている時点の日付を表示する
                     lblRenzokuDate.Text = clsLanguage.DateToDispString(Me.csvKihon.tData(0).dtTime)
                     If clsGra.GraphDisp_VA(Me.CChart, GraPara_VA, csvKihon, True) = False Then
@@ -416,7 +416,7 @@ END_PROC:
             End If
         Next
         '２日分以上ある場合、連続データ有り、期間制御ボタンを表示する
-        If Me.pMAXDAY > 1 Then
+        If Me.pMAXDAY > 0 Then
             BunkauKihonData = True
         End If
 

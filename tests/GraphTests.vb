@@ -1,8 +1,9 @@
 Imports C1.Win.C1Chart
 
 Public Class GraphTests
-    ' A customer (panel PNL-1) with a VA file (ST1-ST3, one blank current cell), a P1 file at
-    ' 1000 W/m2 and 25 ℃ and a P1 file at 800 W/m2 and 45 ℃ (ST1 and ST2, ST2 with twice the current);
+    ' A customer (panel PNL-1) with a VA file (ST1-ST3, one blank current cell), a VA file over two
+    ' days (ST1), a P1 file at 1000 W/m2 and 25 ℃ and a P1 file at 800 W/m2 and 45 ℃ (ST1 and ST2,
+    ' ST2 with twice the current);
     ' another customer's P1 measurement is registered too.
     Private Shared Sub WriteMeasurements()
         TestEnv.Reset()
@@ -14,12 +15,18 @@ Public Class GraphTests
             {"00000001", "20240509", "1000VA01.CSV", "VA"},
             {"00000001", "20240510", "1200P101.CSV", "P1"},
             {"00000001", "20240511", "1200P102.CSV", "P1"},
+            {"00000001", "20240513", "2300VA02.CSV", "VA"},
             {"00000002", "20240512", "0900P101.CSV", "P1"})
         WriteCsv("20240509", "1000VA01.CSV", "ストリング電圧測定,ストリング電流測定", "日射量,850,温度,45,天気,晴",
                  ",ST1,,,ST2,,,ST3,,,,,,,", "時刻,V,A,W,V,A,W,V,A,W,,,,,",
                  "2024/05/09 10:00:00,300,8,2400,301,7,2107,302,6,1812,,,,,",
                  "2024/05/09 10:10:00,310,8,2480,311,,0,312,6,1872,,,,,",
                  "2024/05/09 10:20:00,320,8,2560,321,7,2247,322,6,1932,,,,,")
+        WriteCsv("20240513", "2300VA02.CSV", "ストリング電圧測定,ストリング電流測定", "日射量,850,温度,45,天気,晴",
+                 ",ST1,,,,,,,,,,,,,", "時刻,V,A,W,,,,,,,,,,,",
+                 "2024/05/13 23:40:00,300,8,2400,,,,,,,,,,,",
+                 "2024/05/13 23:50:00,310,8,2480,,,,,,,,,,,",
+                 "2024/05/14 00:00:00,320,8,2560,,,,,,,,,,,")
         Dim rows As New List(Of String)
         For Each p In {"0,5", "10,5", "20,4", "25,2", "30,0"}
             Dim v = p.Split(","c)
@@ -131,6 +138,22 @@ Public Class GraphTests
             Assert.Equal(0, Series(g, 1).Count)
             Assert.Equal(5 * 1000 / 800 + 0.01F * (25 - 45), Series(g, 0)(2).dY.Max(), 5)
             Assert.True(g.lblHanreiHikaku.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FileOverTwoDaysIsShownADayAtATime()
+        WriteMeasurements()
+        Using g = OpenGraphScreen()
+            DoubleClickFile(g.GridKihon, "2300VA02.CSV")
+            Assert.True(g.lblRenzokuDate.Visible And g.btnRenzikuNext.Visible)
+            Assert.Equal(clsLanguage.DateToDispString(#5/13/2024#), g.lblRenzokuDate.Text)
+            Assert.Equal({300.0, 310}, Series(g, 0)(0).dY)
+            g.btnRenzikuNext.PerformClick()
+            Assert.Equal(clsLanguage.DateToDispString(#5/14/2024#), g.lblRenzokuDate.Text)
+            Assert.Equal({320.0}, Series(g, 0)(0).dY)
+            g.btnRenzikuNext.PerformClick()
+            Assert.Equal(Lines()(348), g.lblMsg.Text)
         End Using
     End Sub
 
