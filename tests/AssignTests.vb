@@ -8,10 +8,7 @@ Public Class AssignTests
             Directory.CreateDirectory(TestEnv.Root & sStore & "/20261201")
             File.WriteAllText(TestEnv.Root & sStore & "/20261201/0930VA01.CSV", "")
         Next
-        Using dlg As New DialogDriver(Sub(d As dlgKokyaku)
-                                          d.lstKanaA.SelectedIndex = 0
-                                          d.OK_Button.PerformClick()
-                                      End Sub)
+        Using dlg As New DialogDriver(PickFirstCustomer)
             Global.StringTracerPC.My.MyProject.Forms.frmMain.Show()
             Dim f As New frmWariate
             f.Show()

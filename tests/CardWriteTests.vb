@@ -10,11 +10,7 @@ Public Class CardWriteTests
         TestEnv.WriteTable("DATA.CSV", {"0001", "20261201", "0930VA01.CSV", "VA"}, {"0002", "20261201", "1000P102.CSV", "P1"})
         Directory.CreateDirectory(TestEnv.Root & "CSV/20261201")
         File.WriteAllText(TestEnv.Root & "CSV/20261201/0930VA01.CSV", "x")
-        Using dlg As New DialogDriver(Sub(d As dlgKokyaku)
-                                          d.lstKanaA.SelectedIndex = 0
-                                          d.OK_Button.PerformClick()
-                                      End Sub,
-                                      Sub(d As dlgDrive) d.OK_Button.PerformClick())
+        Using dlg As New DialogDriver(PickFirstCustomer, Sub(d As dlgDrive) d.OK_Button.PerformClick())
             Global.StringTracerPC.My.MyProject.Forms.frmMain.Show()
             Dim f As New frmOutPutCsv
             f.Show()

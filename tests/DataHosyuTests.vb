@@ -6,10 +6,7 @@ Public Class DataHosyuTests
         TestEnv.WriteTable("DATA.CSV", {"0001", "20261201", "0930VA01.CSV", "VA"})
         Directory.CreateDirectory(TestEnv.Root & "CSV/20261201")
         File.WriteAllText(TestEnv.Root & "CSV/20261201/0930VA01.CSV", "")
-        Using dlg As New DialogDriver(Sub(d As dlgKokyaku)
-                                          d.lstKanaA.SelectedIndex = 0
-                                          d.OK_Button.PerformClick()
-                                      End Sub)
+        Using dlg As New DialogDriver(PickFirstCustomer)
             Global.StringTracerPC.My.MyProject.Forms.frmMain.Show()
             Dim f As New frmDataHosyu
             f.Show()

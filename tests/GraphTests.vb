@@ -53,11 +53,7 @@ Public Class GraphTests
     Private Shared Function OpenGraphScreen() As frmGraph
         Dim g As New frmGraph
         g.Show()
-        Using New DialogDriver(Sub(f)
-                                   Dim k = CType(f, dlgKokyaku)
-                                   k.lstKanaA.SelectedIndex = 0
-                                   k.OK_Button.PerformClick()
-                               End Sub)
+        Using New DialogDriver(PickFirstCustomer)
             g.btnKokyakuShow.PerformClick()
         End Using
         Return g

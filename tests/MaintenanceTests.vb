@@ -58,11 +58,7 @@ Public Class MaintenanceTests
         TestEnv.Reset()
         TestEnv.WriteTable("USER.CSV", Customer("0001", "青木", "ｱｵｷ"), Customer("0007", "加藤", "ｶﾄｳ"))
         TestEnv.WriteTable("DATA.CSV", {"0001", "20261201", "0930VA01.CSV", "VA"})
-        Dim pick = Sub(d As dlgKokyaku)
-                       d.lstKanaA.SelectedIndex = 0
-                       d.OK_Button.PerformClick()
-                   End Sub
-        Using dlg As New DialogDriver(pick, pick)
+        Using dlg As New DialogDriver(PickFirstCustomer, PickFirstCustomer)
             Dim f = OpenMaintenance()
             f.btnSinki.PerformClick()
             Assert.Equal("0008", f.txtKokyakuCode.Text)
@@ -159,10 +155,7 @@ Public Class MaintenanceTests
         TestEnv.WriteTable("MAKER.CSV", {"0001", "A社"}, {"0002", "B社"})
         TestEnv.WriteTable("PANEL.CSV", {"M-1", "0001", "0.004", "-0.1", "0.5", "0.00125"}, {"M-3", "0002", "0.003", "-0.2", "0.4", "0.001"})
         TestEnv.WriteTable("USER.CSV", Customer("0001", "青木", "ｱｵｷ", "0002", "M-3"))
-        Using dlg As New DialogDriver(Sub(d As dlgKokyaku)
-                                          d.lstKanaA.SelectedIndex = 0
-                                          d.OK_Button.PerformClick()
-                                      End Sub)
+        Using dlg As New DialogDriver(PickFirstCustomer)
             Dim f = OpenMaintenance()
             f.TabMaintenance.SelectedIndex = 1
             f.cmbPanelMakerName.SelectedIndex = 0

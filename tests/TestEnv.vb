@@ -28,6 +28,12 @@ Public Module TestEnv
         Return File.ReadAllLines(Root & "LANGUAGE/Language.def")
     End Function
 
+    ''' <summary>A DialogDriver answer: picks the first customer of the first kana tab and presses OK.</summary>
+    Public ReadOnly PickFirstCustomer As Action(Of dlgKokyaku) = Sub(d)
+                                                                     d.lstKanaA.SelectedIndex = 0
+                                                                     d.OK_Button.PerformClick()
+                                                                 End Sub
+
     ''' <summary>Writes a DATA table as the program keeps it: UTF-8, every field quoted, a trailing comma.</summary>
     Public Sub WriteTable(ByVal name As String, ByVal ParamArray rows()() As String)
         Directory.CreateDirectory(Root & "DATA")
