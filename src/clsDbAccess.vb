@@ -97,12 +97,12 @@ Public Class clsDbAccess
             poOleTrn.Commit()
             poOLeCon.Close()
         Catch ex As Exception
-            poOleTrn.Rollback()
+            If poOLeCon.State = ConnectionState.Open Then poOleTrn.Rollback()
             poOLeCon.Close()
             LastErrInf = ex.ToString
             ' When a statement throws, i still indexes it, so the message shows the SQL that
-            ' failed.
-            ErrMsg = "ＤＢ更新エラー : " & poSQLCol(i)
+            ' failed; when the connection or the commit fails, no statement is named.
+            ErrMsg = "ＤＢ更新エラー : " & If(i >= 1 And i <= poSQLCol.Count, poSQLCol(i), "")
             bResult = False
         End Try
 
@@ -135,10 +135,10 @@ Public Class clsDbAccess
             poSCTrn.Commit()
             poSCCon.Close()
         Catch ex As Exception
-            poSCTrn.Rollback()
+            If poSCCon.State = ConnectionState.Open Then poSCTrn.Rollback()
             poSCCon.Close()
             LastErrInf = ex.ToString
-            ErrMsg = "ＤＢ更新エラー : " & poSQLCol(i)
+            ErrMsg = "ＤＢ更新エラー : " & If(i >= 1 And i <= poSQLCol.Count, poSQLCol(i), "")
             bResult = False
         End Try
 
@@ -167,7 +167,7 @@ Public Class clsDbAccess
             poSCTrn.Commit()
             poSCCon.Close()
         Catch ex As Exception
-            poSCTrn.Rollback()
+            If poSCCon.State = ConnectionState.Open Then poSCTrn.Rollback()
             poSCCon.Close()
             LastErrInf = ex.ToString
             ErrMsg = "ＤＢ更新エラー : " & sSql & " : " & ex.ToString
