@@ -90,8 +90,8 @@ Public Class clsDialog
         End Try
 
         ' With no drive listed the list stays empty and False is returned.
+        cmbDrive.EndUpdate()
         If BaseCount > 0 Then
-            cmbDrive.EndUpdate()
             cmbDrive.SelectedIndex = 0
             Result = True
         End If

@@ -75,8 +75,8 @@ Public Class dlgDrive
         End Try
 
         ' Preselects the last drive listed, e.g. index 2 when three drives were found.
+        cmbDrive.EndUpdate()
         If iCnt > 0 Then
-            cmbDrive.EndUpdate()
             cmbDrive.SelectedIndex = iCnt - 1
         End If
 

@@ -137,6 +137,7 @@ Public Class frmInputCSV
         End If
 
 EndOfSub:
+        objDrive.Dispose()
         objDrive = Nothing
         objFIO = Nothing
     End Sub

@@ -87,6 +87,7 @@ Public Class frmMain
         frmInputCSV.StartPosition = FormStartPosition.CenterParent
         ' Modal; the menu waits here until the dialog closes.
         frmInputCSV.ShowDialog()
+        frmInputCSV.Dispose()
         frmInputCSV = Nothing
     End Sub
 
@@ -97,6 +98,7 @@ Public Class frmMain
         Dim frmOutPutCsv As New frmOutPutCsv()
         frmOutPutCsv.StartPosition = FormStartPosition.CenterParent
         frmOutPutCsv.ShowDialog()
+        frmOutPutCsv.Dispose()
         frmOutPutCsv = Nothing
     End Sub
 
@@ -107,6 +109,7 @@ Public Class frmMain
         Dim frmMaintenance As New frmMaintenance()
         frmMaintenance.StartPosition = FormStartPosition.CenterParent
         frmMaintenance.ShowDialog()
+        frmMaintenance.Dispose()
         frmMaintenance = Nothing
     End Sub
 
@@ -117,6 +120,7 @@ Public Class frmMain
         Dim frmGraph As New frmGraph()
         frmGraph.StartPosition = FormStartPosition.CenterParent
         frmGraph.ShowDialog()
+        frmGraph.Dispose()
         frmGraph = Nothing
     End Sub
 
@@ -127,6 +131,7 @@ Public Class frmMain
         Dim frmWariate As New frmWariate()
         frmWariate.StartPosition = FormStartPosition.CenterParent
         frmWariate.ShowDialog()
+        frmWariate.Dispose()
         frmWariate = Nothing
     End Sub
 
@@ -137,6 +142,7 @@ Public Class frmMain
         Dim frmDataHosyu As New frmDataHosyu()
         frmDataHosyu.StartPosition = FormStartPosition.CenterParent
         frmDataHosyu.ShowDialog()
+        frmDataHosyu.Dispose()
         frmDataHosyu = Nothing
     End Sub
     '--------------

@@ -149,7 +149,9 @@ Public Class frmOutPutCsv
 
         End If
 
+        w_Kokyaku.Dispose()
         w_Kokyaku = Nothing
+        w_KokyakuEN.Dispose()
         w_KokyakuEN = Nothing
 
     End Sub
@@ -369,6 +371,7 @@ Finally_Proc:
 
         MsgOut(lblMsg, "INFO", clsLanguage.LanguageItemList(66))
 
+        w_sel.Dispose()
         w_sel = Nothing
         w_FileIO = Nothing
 
