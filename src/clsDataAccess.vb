@@ -15,7 +15,8 @@ Public Class clsDataAccess
     Public ErrMsg As String                     '' エラー内容
 
     ''private変数
-    Private cKokyakuData As New KOKYAKU
+    ' A measurement whose customer is not in the list gets these blank names.
+    Private cKokyakuData As New KOKYAKU With {.sKokyakuName = "", .sKanaName = ""}
 
 #Region "データ取得(都度取得する)"
 
@@ -464,7 +465,7 @@ Public Class clsDataAccess
             ' any two values of the form YYYYMMDD in the same month compare equal as YYYYMM.
             ' Exactly one of sCode and sMonthPtn is expected to be blank: the test above handles a
             ' blank month, this one a blank code.
-            If sCode.Trim = "" And sMonthPtn.Trim.Substring(0, sMonthPtn.Length - 2) = sKeisoku_data.sKeisokubi.Trim.Substring(0, sKeisoku_data.sKeisokubi.Length - 2) Then
+            If sCode.Trim = "" AndAlso sMonthPtn.Trim.Substring(0, sMonthPtn.Length - 2) = sKeisoku_data.sKeisokubi.Trim.Substring(0, sKeisoku_data.sKeisokubi.Length - 2) Then
                 syori = True
             End If
 
@@ -522,8 +523,8 @@ Public Class clsDataAccess
                 ''客先
                 sKokyakuData = cKokyakuData
                 For j As Integer = 0 To sArrKokyaku.Count - 1
-                    sKokyakuData = CType(sArrKokyaku(j), KOKYAKU)
-                    If sKeisoku_data.sCode = sKokyakuData.sKokyakuNo Then
+                    If sKeisoku_data.sCode = CType(sArrKokyaku(j), KOKYAKU).sKokyakuNo Then
+                        sKokyakuData = CType(sArrKokyaku(j), KOKYAKU)
                         Exit For
                     End If
                 Next
@@ -611,8 +612,8 @@ Public Class clsDataAccess
                 ''客先
                 sKokyakuData = cKokyakuData
                 For j As Integer = 0 To sArrKokyaku.Count - 1
-                    sKokyakuData = CType(sArrKokyaku(j), KOKYAKU)
-                    If sKeisoku_data.sCode = sKokyakuData.sKokyakuNo Then
+                    If sKeisoku_data.sCode = CType(sArrKokyaku(j), KOKYAKU).sKokyakuNo Then
+                        sKokyakuData = CType(sArrKokyaku(j), KOKYAKU)
                         Exit For
                     End If
                 Next

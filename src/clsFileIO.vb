@@ -147,10 +147,12 @@ Public Class clsFileIO
             Dim srcDirPath As String
             Dim sResult2 As String() = System.IO.Directory.GetDirectories(sDirFrom)
             For Each srcDirPath In sResult2
-                ' Each nested call catches its own errors and shows its own message. Its
-                ' result is not checked, so copying goes on and this call still returns True.
-                pfCopyDir(srcDirPath, sDirTo & _
-                System.IO.Path.GetFileName(srcDirPath))
+                ' Each nested call catches its own errors and shows its own message. When it
+                ' fails, copying stops here and this call returns False too.
+                If Not pfCopyDir(srcDirPath, sDirTo & _
+                System.IO.Path.GetFileName(srcDirPath)) Then
+                    Exit Function
+                End If
             Next
 
             pfCopyDir = True
@@ -260,94 +262,95 @@ Public Class clsFileIO
         Try
             ' Code page 932 is Japanese Shift-JIS. Measurement files are read in that
             ' encoding, unlike the UTF-8 lists.
-            Dim MyReader As New FileIO.TextFieldParser(csvFileName, System.Text.Encoding.GetEncoding(932))
-            MyReader.TextFieldType = FileIO.FieldType.Delimited
-            MyReader.Delimiters = New String() {","}
-            MyReader.HasFieldsEnclosedInQuotes = True   '文字区切りのカンマを無視
-            MyReader.TrimWhiteSpace = False             '空白を削除しない
+            Using MyReader As New FileIO.TextFieldParser(csvFileName, System.Text.Encoding.GetEncoding(932))
+                MyReader.TextFieldType = FileIO.FieldType.Delimited
+                MyReader.Delimiters = New String() {","}
+                MyReader.HasFieldsEnclosedInQuotes = True   '文字区切りのカンマを無視
+                MyReader.TrimWhiteSpace = False             '空白を削除しない
 
-            l = 0
-            While Not MyReader.EndOfData
-                Dim currentRow As String() = MyReader.ReadFields()
+                l = 0
+                While Not MyReader.EndOfData
+                    Dim currentRow As String() = MyReader.ReadFields()
 
-                lstRows.Add(currentRow)
+                    lstRows.Add(currentRow)
 
-                '読込行刷き分け
-                Select Case l
-                    Case 0
-                        csvData.Header1 = currentRow
-                    Case 1
-                        csvData.Header2 = currentRow
-                    Case 2
-                        csvData.Header3 = currentRow
-                    Case 3
-                        csvData.Header4 = currentRow
-                    Case 4
-                        csvData.Header5 = currentRow
-                    Case 5
-                        csvData.Header6 = currentRow
-                    Case Else
-                        ' Rows 0 to 5 are headers. File row l becomes tData(l - 6), so the
-                        ' seventh line is tData(0) and the ninth is tData(2). The array grows
-                        ' by one element for each row.
-                        ReDim Preserve csvData.tData(l - 6)
+                    '読込行刷き分け
+                    Select Case l
+                        Case 0
+                            csvData.Header1 = currentRow
+                        Case 1
+                            csvData.Header2 = currentRow
+                        Case 2
+                            csvData.Header3 = currentRow
+                        Case 3
+                            csvData.Header4 = currentRow
+                        Case 4
+                            csvData.Header5 = currentRow
+                        Case 5
+                            csvData.Header6 = currentRow
+                        Case Else
+                            ' Rows 0 to 5 are headers. File row l becomes tData(l - 6), so the
+                            ' seventh line is tData(0) and the ninth is tData(2). The array grows
+                            ' by one element for each row.
+                            ReDim Preserve csvData.tData(l - 6)
 
-                        ' Only these five types size fData. With any other sType the array
-                        ' stays unallocated, and the first value written below throws.
-                        Select Case sType
-                            Case "VA"
-                                ReDim csvData.tData(l - 6).fData(15 - 1)
-                            Case "VV"
-                                ReDim csvData.tData(l - 6).fData(15 - 1)
-                            Case "AA"
-                                ReDim csvData.tData(l - 6).fData(15 - 1)
-                            Case "P1"
-                                ReDim csvData.tData(l - 6).fData(18 - 1)
-                            Case "P2"
-                                ReDim csvData.tData(l - 6).fData(18 - 1)
-                        End Select
+                            ' Only these five types size fData. With any other sType the array
+                            ' stays unallocated, and the first value written below throws.
+                            Select Case sType
+                                Case "VA"
+                                    ReDim csvData.tData(l - 6).fData(15 - 1)
+                                Case "VV"
+                                    ReDim csvData.tData(l - 6).fData(15 - 1)
+                                Case "AA"
+                                    ReDim csvData.tData(l - 6).fData(15 - 1)
+                                Case "P1"
+                                    ReDim csvData.tData(l - 6).fData(18 - 1)
+                                Case "P2"
+                                    ReDim csvData.tData(l - 6).fData(18 - 1)
+                            End Select
 
-                        If l = 6 Then
-                            strTime = currentRow(0)     '先頭データのみ時刻を取得
-                        End If
-
-                        ' A blank time takes the time of the first data row, captured once
-                        ' above, not the time of the row just before it. If the first data row
-                        ' itself has no time, CDate("") throws and the whole read returns
-                        ' False.
-                        If currentRow(0).Trim() = "" Then
-                            '時刻未入力の場合は以前の値を設定
-                            csvData.tData(l - 6).dtTime = CDate(strTime)
-                        Else
-                            csvData.tData(l - 6).dtTime = CDate(currentRow(0))
-                        End If
-
-                        csvData.sDtType = sType
-
-                        ' Column 0 is the time and column ii goes to fData(ii - 1). A VA, VV
-                        ' or AA row may therefore hold at most 16 fields, and a P1 or P2 row
-                        ' at most 19. A longer row runs past fData and fails the read.
-                        For ii = 1 To currentRow.Length - 1
-                            If currentRow(ii).Trim() = "" Then
-                                ' -99.9 marks a blank measurement so it stays distinct from a
-                                ' real zero.
-                                csvData.tData(l - 6).fData(ii - 1) = -99.9F
-                            Else
-                                ' CSng, like CDate above, parses with the current culture, so
-                                ' decimal and date separators in the file must match the
-                                ' machine's settings.
-                                csvData.tData(l - 6).fData(ii - 1) = CSng(currentRow(ii))
+                            If l = 6 Then
+                                strTime = currentRow(0)     '先頭データのみ時刻を取得
                             End If
-                        Next
-                End Select
 
-                l += 1
-                ' This is set on every pass, so after the loop it equals the total line count
-                ' minus 6. A file of 4 lines leaves -2, and a file of headers only leaves 0.
-                csvData.iDtCnt = l - 6
-            End While
+                            ' A blank time takes the time of the first data row, captured once
+                            ' above, not the time of the row just before it. If the first data row
+                            ' itself has no time, CDate("") throws and the whole read returns
+                            ' False.
+                            If currentRow(0).Trim() = "" Then
+                                '時刻未入力の場合は以前の値を設定
+                                csvData.tData(l - 6).dtTime = CDate(strTime)
+                            Else
+                                csvData.tData(l - 6).dtTime = CDate(currentRow(0))
+                            End If
 
-            MyReader.Close()
+                            csvData.sDtType = sType
+
+                            ' Column 0 is the time and column ii goes to fData(ii - 1). A VA, VV
+                            ' or AA row may therefore hold at most 16 fields, and a P1 or P2 row
+                            ' at most 19. A longer row runs past fData and fails the read.
+                            For ii = 1 To currentRow.Length - 1
+                                If currentRow(ii).Trim() = "" Then
+                                    ' -99.9 marks a blank measurement so it stays distinct from a
+                                    ' real zero.
+                                    csvData.tData(l - 6).fData(ii - 1) = -99.9F
+                                Else
+                                    ' CSng, like CDate above, parses with the current culture, so
+                                    ' decimal and date separators in the file must match the
+                                    ' machine's settings.
+                                    csvData.tData(l - 6).fData(ii - 1) = CSng(currentRow(ii))
+                                End If
+                            Next
+                    End Select
+
+                    l += 1
+                    ' This is set on every pass, so after the loop it equals the total line count
+                    ' minus 6. A file of 4 lines leaves -2, and a file of headers only leaves 0.
+                    csvData.iDtCnt = l - 6
+                End While
+
+                MyReader.Close()
+            End Using
             pfCsv = True
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -380,80 +383,81 @@ Public Class clsFileIO
         pfCsv = False
         Try
             ' UTF-8 matches the encoding pfWriteCsvData writes.
-            Dim MyReader As New FileIO.TextFieldParser(csvFileName, System.Text.Encoding.UTF8)
-            MyReader.TextFieldType = FileIO.FieldType.Delimited
-            MyReader.Delimiters = New String() {","}
-            MyReader.HasFieldsEnclosedInQuotes = True   '文字区切りのカンマを無視
-            MyReader.TrimWhiteSpace = False             '空白を削除しない
+            Using MyReader As New FileIO.TextFieldParser(csvFileName, System.Text.Encoding.UTF8)
+                MyReader.TextFieldType = FileIO.FieldType.Delimited
+                MyReader.Delimiters = New String() {","}
+                MyReader.HasFieldsEnclosedInQuotes = True   '文字区切りのカンマを無視
+                MyReader.TrimWhiteSpace = False             '空白を削除しない
 
-            ' Records are appended, and csvData is not cleared first on a successful read, so
-            ' the caller should pass an empty list.
-            l = 0
-            While Not MyReader.EndOfData
-                ' No header is skipped; every line becomes one record, matching what
-                ' pfWriteCsvData writes. Extra fields are ignored. Too few fields (MK needs 2,
-                ' PL 6, KO 14, SO 4) throws and returns False, with the records read so far
-                ' left in csvData.
-                Dim currentRow As String() = MyReader.ReadFields()
+                ' Records are appended, and csvData is not cleared first on a successful read, so
+                ' the caller should pass an empty list.
+                l = 0
+                While Not MyReader.EndOfData
+                    ' No header is skipped; every line becomes one record, matching what
+                    ' pfWriteCsvData writes. Extra fields are ignored. Too few fields (MK needs 2,
+                    ' PL 6, KO 14, SO 4) throws and returns False, with the records read so far
+                    ' left in csvData.
+                    Dim currentRow As String() = MyReader.ReadFields()
 
-                '読込行刷き分け
-                Select Case sType
-                    Case "MK"
-                        Dim tPanelMaker As New clsDefine.PANEL_MAKER
-                        tPanelMaker.sPanelMaker = currentRow(0)
-                        tPanelMaker.sPanelMakerName = currentRow(1)
+                    '読込行刷き分け
+                    Select Case sType
+                        Case "MK"
+                            Dim tPanelMaker As New clsDefine.PANEL_MAKER
+                            tPanelMaker.sPanelMaker = currentRow(0)
+                            tPanelMaker.sPanelMakerName = currentRow(1)
 
-                        csvData.Add(tPanelMaker)
+                            csvData.Add(tPanelMaker)
 
-                    Case "PL"
-                        Dim tPanel As New clsDefine.PANEL
-                        tPanel.sPanelKata = currentRow(0)
-                        tPanel.sPanelMaker = currentRow(1)
-                        ' Single.Parse follows the current culture, as ToString does when
-                        ' writing, so a file moved between machines with different decimal
-                        ' separators may not read back.
-                        tPanel.fTanraku = Single.Parse(currentRow(2))
-                        tPanel.fKaihou = Single.Parse(currentRow(3))
-                        tPanel.fTyokuretu = Single.Parse(currentRow(4))
-                        tPanel.fKyokusen = Single.Parse(currentRow(5))
+                        Case "PL"
+                            Dim tPanel As New clsDefine.PANEL
+                            tPanel.sPanelKata = currentRow(0)
+                            tPanel.sPanelMaker = currentRow(1)
+                            ' Single.Parse follows the current culture, as ToString does when
+                            ' writing, so a file moved between machines with different decimal
+                            ' separators may not read back.
+                            tPanel.fTanraku = Single.Parse(currentRow(2))
+                            tPanel.fKaihou = Single.Parse(currentRow(3))
+                            tPanel.fTyokuretu = Single.Parse(currentRow(4))
+                            tPanel.fKyokusen = Single.Parse(currentRow(5))
 
-                        csvData.Add(tPanel)
+                            csvData.Add(tPanel)
 
-                    Case "KO"
-                        Dim tKokyaku As New clsDefine.KOKYAKU
-                        tKokyaku.sKokyakuNo = currentRow(0)
-                        tKokyaku.sKokyakuName = currentRow(1)
-                        tKokyaku.sKanaName = currentRow(2)
-                        tKokyaku.sSetti = currentRow(3)
-                        tKokyaku.sYuubin = currentRow(4)
-                        tKokyaku.sJyuusyo = currentRow(5)
-                        tKokyaku.sTel1 = currentRow(6)
-                        tKokyaku.sTel2 = currentRow(7)
-                        tKokyaku.sMail = currentRow(8)
-                        tKokyaku.sPanelMaker = currentRow(9)
-                        tKokyaku.sPanelKata = currentRow(10)
-                        tKokyaku.sPawakonMaker = currentRow(11)
-                        tKokyaku.sTourokubi = currentRow(12)
-                        tKokyaku.sSettibi = currentRow(13)
+                        Case "KO"
+                            Dim tKokyaku As New clsDefine.KOKYAKU
+                            tKokyaku.sKokyakuNo = currentRow(0)
+                            tKokyaku.sKokyakuName = currentRow(1)
+                            tKokyaku.sKanaName = currentRow(2)
+                            tKokyaku.sSetti = currentRow(3)
+                            tKokyaku.sYuubin = currentRow(4)
+                            tKokyaku.sJyuusyo = currentRow(5)
+                            tKokyaku.sTel1 = currentRow(6)
+                            tKokyaku.sTel2 = currentRow(7)
+                            tKokyaku.sMail = currentRow(8)
+                            tKokyaku.sPanelMaker = currentRow(9)
+                            tKokyaku.sPanelKata = currentRow(10)
+                            tKokyaku.sPawakonMaker = currentRow(11)
+                            tKokyaku.sTourokubi = currentRow(12)
+                            tKokyaku.sSettibi = currentRow(13)
 
-                        csvData.Add(tKokyaku)
+                            csvData.Add(tKokyaku)
 
-                    Case "SO"
-                        Dim tKeisoku As New clsDefine.KEISOKU_DATA
-                        tKeisoku.sCode = currentRow(0)
-                        tKeisoku.sKeisokubi = currentRow(1)
-                        tKeisoku.sFileName = currentRow(2)
-                        tKeisoku.sSyubetu = currentRow(3)
+                        Case "SO"
+                            Dim tKeisoku As New clsDefine.KEISOKU_DATA
+                            tKeisoku.sCode = currentRow(0)
+                            tKeisoku.sKeisokubi = currentRow(1)
+                            tKeisoku.sFileName = currentRow(2)
+                            tKeisoku.sSyubetu = currentRow(3)
 
-                        csvData.Add(tKeisoku)
+                            csvData.Add(tKeisoku)
 
-                End Select
+                    End Select
 
-                l += 1
+                    l += 1
 
-            End While
+                End While
 
-            MyReader.Close()
+                MyReader.Close()
+            End Using
             pfCsv = True
         Catch ex As IO.FileNotFoundException
             'ファイルが存在しない場合
@@ -525,15 +529,15 @@ Public Class clsFileIO
                         ' Each field is quoted and followed by a comma, so every line ends in
                         ' a comma. A maker row comes out as "A","B", and reads back as three
                         ' fields, the last one empty.
-                        strres &= """" & tPanelMaker.sPanelMaker & ""","
-                        strres &= """" & tPanelMaker.sPanelMakerName & ""","
+                        strres &= """" & Replace(tPanelMaker.sPanelMaker, """", """""") & ""","
+                        strres &= """" & Replace(tPanelMaker.sPanelMakerName, """", """""") & ""","
 
 
                     Case "PL"
                         Dim tPanel As New clsDefine.PANEL
                         tPanel = CType(csvData(l), clsDefine.PANEL)
-                        strres &= """" & tPanel.sPanelKata & ""","
-                        strres &= """" & tPanel.sPanelMaker & ""","
+                        strres &= """" & Replace(tPanel.sPanelKata, """", """""") & ""","
+                        strres &= """" & Replace(tPanel.sPanelMaker, """", """""") & ""","
                         strres &= """" & tPanel.fTanraku.ToString() & ""","
                         strres &= """" & tPanel.fKaihou.ToString() & ""","
                         strres &= """" & tPanel.fTyokuretu.ToString() & ""","
@@ -543,20 +547,20 @@ Public Class clsFileIO
                     Case "KO"
                         Dim tKokyaku As New clsDefine.KOKYAKU
                         tKokyaku = CType(csvData(l), clsDefine.KOKYAKU)
-                        strres &= """" & tKokyaku.sKokyakuNo & ""","
-                        strres &= """" & tKokyaku.sKokyakuName & ""","
-                        strres &= """" & tKokyaku.sKanaName & ""","
-                        strres &= """" & tKokyaku.sSetti & ""","
-                        strres &= """" & tKokyaku.sYuubin & ""","
-                        strres &= """" & tKokyaku.sJyuusyo & ""","
-                        strres &= """" & tKokyaku.sTel1 & ""","
-                        strres &= """" & tKokyaku.sTel2 & ""","
-                        strres &= """" & tKokyaku.sMail & ""","
-                        strres &= """" & tKokyaku.sPanelMaker & ""","
-                        strres &= """" & tKokyaku.sPanelKata & ""","
-                        strres &= """" & tKokyaku.sPawakonMaker & ""","
-                        strres &= """" & tKokyaku.sTourokubi & ""","
-                        strres &= """" & tKokyaku.sSettibi & ""","
+                        strres &= """" & Replace(tKokyaku.sKokyakuNo, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sKokyakuName, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sKanaName, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sSetti, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sYuubin, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sJyuusyo, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sTel1, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sTel2, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sMail, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sPanelMaker, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sPanelKata, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sPawakonMaker, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sTourokubi, """", """""") & ""","
+                        strres &= """" & Replace(tKokyaku.sSettibi, """", """""") & ""","
 
 
                     Case "SO"
@@ -640,28 +644,29 @@ Public Class clsFileIO
 
         Try
             ' Read as Shift-JIS, like the measurement files.
-            Dim MyReader As New FileIO.TextFieldParser(csvFileName, System.Text.Encoding.GetEncoding(932))
-            MyReader.TextFieldType = FileIO.FieldType.Delimited
-            MyReader.Delimiters = New String() {","}
-            MyReader.HasFieldsEnclosedInQuotes = True   '文字区切りのカンマを無視
-            MyReader.TrimWhiteSpace = False             '空白を削除しない
+            Using MyReader As New FileIO.TextFieldParser(csvFileName, System.Text.Encoding.GetEncoding(932))
+                MyReader.TextFieldType = FileIO.FieldType.Delimited
+                MyReader.Delimiters = New String() {","}
+                MyReader.HasFieldsEnclosedInQuotes = True   '文字区切りのカンマを無視
+                MyReader.TrimWhiteSpace = False             '空白を削除しない
 
-            l = 0
-            While Not MyReader.EndOfData
-                Dim currentRow As String() = MyReader.ReadFields()
+                l = 0
+                While Not MyReader.EndOfData
+                    Dim currentRow As String() = MyReader.ReadFields()
 
-                '読込行刷き分け
-                If l > 2 Then
-                    Dim stcData As New clsSTCData(currentRow, 0)
-                    If stcData.State = True Then
-                        csvData.Add(stcData)
+                    '読込行刷き分け
+                    If l > 2 Then
+                        Dim stcData As New clsSTCData(currentRow, 0)
+                        If stcData.State = True Then
+                            csvData.Add(stcData)
+                        End If
                     End If
-                End If
 
-                l += 1
-            End While
+                    l += 1
+                End While
 
-            MyReader.Close()
+                MyReader.Close()
+            End Using
             pfCsv = True
         Catch ex As IO.FileNotFoundException
             'ファイルが存在しない場合

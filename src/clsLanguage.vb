@@ -207,9 +207,10 @@ Public Class clsLanguage
         Dim InputDate As String = DispDate
         Dim LocalDate As Date
 
-        ' Parsing uses the current culture, and unparseable text is returned as given. For
-        ' example, 2001/02/03 becomes 20010203.
-        If Date.TryParse(InputDate, LocalDate) Then
+        ' Japanese dates are parsed in the current culture and the others in en-us, the cultures
+        ' DirDateToDispString writes them in; unparseable text is returned as given. For example,
+        ' 2001/02/03 becomes 20010203.
+        If Date.TryParse(InputDate, If(LanguageType = LanguageKind.Japanese, CultureInfo.CurrentCulture, CultureInfo.CreateSpecificCulture("en-us")), DateTimeStyles.None, LocalDate) Then
             'ディレクトリ日付文字列変換
             InputDate = LocalDate.ToString("yyyyMMdd")
         End If

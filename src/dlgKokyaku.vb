@@ -4,7 +4,7 @@ Public Class dlgKokyaku
     Public sKokyakuCode As String   '顧客コード
     Public sKokyakuName As String   '顧客名
     Private sArrLst As New clsKokyakuList
-    Private iSelectionIndex As Integer
+    Private iSelectionIndex As Integer = -1
 
     Public Sub New()
         InitializeComponent()
@@ -20,7 +20,7 @@ Public Class dlgKokyaku
     '*  OKボタン押下
     '****************************************************
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        ' -1 is set by setListItem after every refill. Before the first refill the value is 0.
+        ' -1 until a name is picked; setListItem sets it again after every refill.
         If iSelectionIndex = -1 Then
             MessageBox.Show("何も選択されていません")
             Exit Sub
@@ -77,7 +77,7 @@ Public Class dlgKokyaku
     '*  タブコントロールクリック時
     '^※選択されたタブのリストボックスへ顧客情報をデータバインディング
     '****************************************************
-    Private Sub TabList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabList.Click
+    Private Sub TabList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabList.SelectedIndexChanged
         Dim tc As TabControl = CType(sender, TabControl)    'タブコントロール
         ' This placeholder is only filled if SelectedIndex falls outside 0–11.
         Dim objLst As New ListBox   'リストボックス
@@ -119,6 +119,9 @@ Public Class dlgKokyaku
         If objData.GetKokyakuName(tc.SelectedIndex, sArrLst, frmMain.sArrKokyaku) Then
 
             '顧客リスト選択ボックス設定処理
+            setListItem(objLst, sArrLst)
+        Else
+            ' No match: the list is emptied too, so it never shows names sArrLst no longer holds.
             setListItem(objLst, sArrLst)
         End If
         objLst = Nothing

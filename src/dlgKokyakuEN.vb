@@ -12,10 +12,10 @@ Public Class dlgKokyakuEN
     Public sKokyakuName As String
     Private sArrLst As New clsKokyakuList
     ''' <summary>
-    ''' Starts at 0 and becomes -1 only once setListItem runs. -1 means nothing is selected in the
-    ''' current list.
+    ''' Starts at -1 and is set again by setListItem. -1 means nothing is selected in the current
+    ''' list.
     ''' </summary>
-    Private iSelectionIndex As Integer
+    Private iSelectionIndex As Integer = -1
 
     Public Sub New()
         MyBase.New()
@@ -57,7 +57,7 @@ Public Class dlgKokyakuEN
         End If
     End Sub
 
-    Private Sub TabList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabList.Click
+    Private Sub TabList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabList.SelectedIndexChanged
         Dim cls As clsDataAccess
         Dim iIx As Integer
         Dim objList As New ListBox
@@ -100,6 +100,9 @@ Public Class dlgKokyakuEN
 
         sArrLst.Clear()
         If cls.GetKokyakuNameEN(iIx, sArrLst, frmMain.sArrKokyaku) = True Then
+            Call setListItem(objList, sArrLst)
+        Else
+            ' No match: the list is emptied too, so it never shows names sArrLst no longer holds.
             Call setListItem(objList, sArrLst)
         End If
         objList = Nothing

@@ -240,6 +240,8 @@ Public Class frmDataHosyu
         Call MsgOut(lblMsg, "INFO", CStr(clsLanguage.LanguageItemList(392)))
 JUMP_EXIT:
         '終了処理
+        frmDiag.Dispose()
+        frmDiagEN.Dispose()
         frmDiag = Nothing
         clsDat = Nothing
         frmDiagEN = Nothing
@@ -258,15 +260,16 @@ JUMP_EXIT:
         frmDiag.ShowDialog()
         Me.lblKokyakuCode.Text = ""
         Me.lblKokyakuName.Text = ""
-        ' If the converted date fails Date.TryParse, it is dropped and the previous date label is
-        ' kept, even though the customer has already been cleared.
+        ' If the converted date does not read back as a date, it is dropped and the previous date
+        ' label is kept, even though the customer has already been cleared.
         If frmDiag.DialogResult = Windows.Forms.DialogResult.OK AndAlso Not frmDiag.sSelectDate.Trim = "" Then
             Dim tTst As Date
             sDate = clsLanguage.DirDateToDispString(frmDiag.sSelectDate)
-            If Date.TryParse(sDate, tTst) Then
+            If Date.TryParseExact(clsLanguage.DispDateToDirString(sDate), "yyyyMMdd", Nothing, Globalization.DateTimeStyles.None, tTst) Then
                 Me.lblSokuteibi.Text = sDate
             End If
         End If
+        frmDiag.Dispose()
         frmDiag = Nothing
 
         Call MsgOut(lblMsg, "INFO", CStr(clsLanguage.LanguageItemList(394)))
@@ -319,10 +322,10 @@ JUMP_EXIT:
 
         If sDateStr <> "" Then
             Try
-                ' The label only ever holds text that passed Date.TryParse in
-                ' btnSokuteiShow_Click. Here it is turned back into the eight-digit yyyyMMdd form
-                ' that GetKeisokuKanriDate searches on.
-                tDD = CDate(sDateStr)    ' 日付書式チェック
+                ' The label only ever holds text that passed the check in btnSokuteiShow_Click.
+                ' Here it is turned back into the eight-digit yyyyMMdd form that
+                ' GetKeisokuKanriDate searches on.
+                tDD = Date.ParseExact(clsLanguage.DispDateToDirString(sDateStr), "yyyyMMdd", Nothing)    ' 日付書式チェック
                 sDateStr = tDD.ToString("yyyyMMdd")
             Catch ex As Exception
                 Call MsgOut(lblMsg, "ERR", CStr(clsLanguage.LanguageItemList(396)))      'キー()データアクセスエラー
@@ -623,7 +626,7 @@ JUMP_EXIT:
                 ' The management record is deleted before its file. A failure stops at that row,
                 ' and rows handled earlier stay deleted.
                 If Not clsDat.DeleteKeisokuKanri(sNo, sFld, sFil, frmMain.sArrSokutei) Then  ' 測定管理テーブルアクセス
-                    sErrMsg = CStr(clsLanguage.LanguageItemList(407) & sNo & "," & sFld & "," & sFil)      '測定管理テーブル削除エラー
+                    Call MsgOut(lblMsg, "ERR", CStr(clsLanguage.LanguageItemList(407) & sNo & "," & sFld & "," & sFil))      '測定管理テーブル削除エラー
                     GoTo JUMP_EXIT
                 End If
                 ' データファイル削除
@@ -811,14 +814,14 @@ JUMP_EXIT:
         Else
             'ファイルパス生成
             sFilPth = sToPth & "\" & txtBackupFile.Text
+            If txtBackupFile.Text.Trim = "" Then
+                Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(420)))    ' バックアップファイル名を指定してください。
+                GoTo JUMP_EXIT
+            End If
             ' An existing folder with the chosen name stops the backup, so an earlier backup is
             ' never overwritten.
             If clsFl.pfCheckDir(sFilPth) Then   ' ファイル名が存在する場合エラー
                 Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(419)))    ' 指定したファイルは既に存在します。上書きする場合は、指定したファイルを削除してください
-                GoTo JUMP_EXIT
-            End If
-            If txtBackupFile.Text.Trim = "" Then
-                Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(420)))    ' バックアップファイル名を指定してください。
                 GoTo JUMP_EXIT
             End If
         End If
@@ -999,49 +1002,49 @@ JUMP_EXIT:
                 sDstPth = sCurPth & "CSV\"
                 sSrcPth = lblRestoreFile.Text.Trim & "\CSV\"
                 If Not clsFl.pfCopyDir(sSrcPth, sDstPth) Then
-                    Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(442)))   'バックアップファイルの復元　エラー　CSVフォルダー
-                    GoTo JUMP_EXIT
+                    Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(442)))   'バックアップファイルの復元　エラー　CSVフォルダー
+                    GoTo JUMP_EXIT_COPY
                 End If
 
                 ' 未登録データのコピー
                 sDstPth = sCurPth & "UNKNOWN"
                 sSrcPth = lblRestoreFile.Text.Trim & "\UNKNOWN"
                 If Not clsFl.pfCopyDir(sSrcPth, sDstPth) Then
-                    Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(443)))       'バックアップファイルの復元　エラー　Unknown
-                    GoTo JUMP_EXIT
+                    Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(443)))       'バックアップファイルの復元　エラー　Unknown
+                    GoTo JUMP_EXIT_COPY
                 End If
 
                 ' DATAフォルダーのコピー
                 sDstPth = sCurPth & "DATA\"
                 sSrcPth = lblRestoreFile.Text.Trim & "\DATA\"
                 If Not clsFl.pfCopyDir(sSrcPth, sDstPth) Then
-                    Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(444)))
-                    GoTo JUMP_EXIT
+                    Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(444)))
+                    GoTo JUMP_EXIT_COPY
                 End If
             Else
                 '初期化が選択された時のフォルダー再作成
                 If Not clsFl.pfDeleteDir(sCurPth & "CSV\") Then
-                    Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(445)))     'CSVフォルダー削除エラー
+                    Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(445)))     'CSVフォルダー削除エラー
                     GoTo JUMP_EXIT
                 End If
                 If Not clsFl.pfMakeDir(sCurPth & "CSV\") Then
-                    Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(446)))   'CSVフォルダー生成　エラー
+                    Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(446)))   'CSVフォルダー生成　エラー
                     GoTo JUMP_EXIT
                 End If
                 If Not clsFl.pfDeleteDir(sCurPth & "UNKNOWN") Then
-                    Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(447)))   '未登録　フォルダー　削除エラー
+                    Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(447)))   '未登録　フォルダー　削除エラー
                     GoTo JUMP_EXIT
                 End If
                 If Not clsFl.pfMakeDir(sCurPth & "UNKNOWN") Then
-                    Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(448)))   '未登録　フォルダー　生成エラー
+                    Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(448)))   '未登録　フォルダー　生成エラー
                     GoTo JUMP_EXIT
                 End If
                 If Not clsFl.pfDeleteDir(sCurPth & "DATA\") Then
-                    Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(449)))   'DATAフォルダー　削除エラー
+                    Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(449)))   'DATAフォルダー　削除エラー
                     GoTo JUMP_EXIT
                 End If
                 If Not clsFl.pfMakeDir(sCurPth & "DATA\") Then
-                    Call MsgOut(lblBackupMsg, "ERR", CStr(clsLanguage.LanguageItemList(450)))   'DATAフォルダー生成エラー
+                    Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(450)))   'DATAフォルダー生成エラー
                     GoTo JUMP_EXIT
                 End If
             End If
@@ -1055,7 +1058,14 @@ JUMP_EXIT:
             ' On success this skips the move-back block.
             GoTo JUMP_EXIT
 
-' Reached only from a failed move. All three moves back are tried no matter which one failed.
+' Reached only from a failed copy from the backup: what was copied so far is deleted, so that
+' the saved folders can move back into place.
+JUMP_EXIT_COPY:
+            For Each sDir As String In New String() {"CSV\", "UNKNOWN", "DATA\"}
+                If clsFl.pfCheckDir(sCurPth & sDir) Then clsFl.pfDeleteDir(sCurPth & sDir)
+            Next
+
+' Reached from a failed move or copy. All three moves back are tried no matter which one failed.
 ' MsgOut replaces the label text, so only the last error stays visible.
 JUMP_EXIT_ALT:
             ' バックアップしたフォルダーを元に戻す

@@ -283,7 +283,9 @@ Partial Public Class frmGraph
         End If
 
 
+        fKokyaku.Dispose()
         fKokyaku = Nothing
+        fKokyakuEN.Dispose()
         fKokyakuEN = Nothing
 
         MsgOut(lblMsg, "INFO", CStr(LanguageItemList(331)))    'データを指定してください
@@ -312,14 +314,15 @@ Partial Public Class frmGraph
         AndAlso fCalendar.sSelectDate.Trim <> "" Then
             sDate = DirDateToDispString(fCalendar.sSelectDate)
             Dim dtvalue As DateTime
-            ' The converted date must parse under the current culture, or no search is made and
-            ' the date box keeps its old value.
-            If DateTime.TryParse(sDate, dtvalue) = True Then
+            ' The converted date must read back as a date, or no search is made and the date box
+            ' keeps its old value.
+            If DateTime.TryParseExact(DispDateToDirString(sDate), "yyyyMMdd", Nothing, Globalization.DateTimeStyles.None, dtvalue) = True Then
                 txtKeisokubi.Text = sDate
                 DispKihonIchiran()
 
             End If
         End If
+        fCalendar.Dispose()
         fCalendar = Nothing
         MsgOut(lblMsg, "INFO", CStr(LanguageItemList(332)))        'データを選択してください
     End Sub

@@ -305,6 +305,8 @@ Public Class frmMaintenance
             End If
         End If
 
+        frmlocaldlgKokyaku.Dispose()
+        frmlocaldlgKokyakuEN.Dispose()
         frmlocaldlgKokyaku = Nothing
         frmlocaldlgKokyakuEN = Nothing
 
@@ -486,6 +488,8 @@ Public Class frmMaintenance
                             Exit Sub
                         End If
 
+                    Else
+                        Exit Sub
                     End If
                 End If
 
@@ -736,7 +740,8 @@ Public Class frmMaintenance
 
                 '情報の更新
                 If jClsDA.UpdatePanel(jtblPanel, frmMain.sArrPanel, jstrErrMsg) = False Then
-
+                    ' The failed write has shown its message; the inputs stay for another try.
+                    Exit Sub
                 End If
 
             Case MaintenanceMode.Update_Kata

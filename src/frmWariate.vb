@@ -171,6 +171,8 @@ Public Class frmWariate
             MsgOut(lblMsg, "INFO", clsLanguage.LanguageItemList(101))
         End If
 
+        objForm.Dispose()
+        objFormEN.Dispose()
         objForm = Nothing
         objFormEN = Nothing
     End Sub
@@ -605,13 +607,6 @@ ExitProc:
 
         bRet = False
 
-        ' The management record is deleted before the file is copied, so a later copy failure
-        ' leaves the record already gone.
-        If Not objDataAccess.DeleteKeisokuKanri(txtKNo.Text, sDate, sFileName, frmMain.sArrSokutei) Then
-            sErrMsg = clsLanguage.LanguageItemList(118) & txtKNo.Text & "," & sDate & "," & sFileName
-            Exit Function
-        End If
-
         ' sCsvPath must end with a separator, because sDate is appended directly. sUnkouwPath must
         ' not, because a separator is added here.
         sFrom = sCsvPath & sDate & "\" & sFileName
@@ -641,6 +636,13 @@ ExitProc:
             End If
         Else
             sErrMsg = clsLanguage.LanguageItemList(121) & sFileName
+            Exit Function
+        End If
+
+        ' The management record is deleted only once the file is back in UNKNOWN, so a failed
+        ' copy leaves the measurement assigned.
+        If Not objDataAccess.DeleteKeisokuKanri(txtKNo.Text, sDate, sFileName, frmMain.sArrSokutei) Then
+            sErrMsg = clsLanguage.LanguageItemList(118) & txtKNo.Text & "," & sDate & "," & sFileName
             Exit Function
         End If
 

@@ -37,4 +37,25 @@ Public Class AssignTests
             Assert.Single(dlg.Messages)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ReleaseKeepsTheMeasurementWhoseFileCannotGoBack()
+        TestEnv.Reset()
+        TestEnv.WriteTable("USER.CSV", {"0001", "青木", "ｱｵｷ", "", "", "", "", "", "", "", "", "", "", ""})
+        TestEnv.WriteTable("DATA.CSV", {"0001", "20261201", "0930VA01.CSV", "VA"})   ' its file is gone from CSV
+        Using dlg As New DialogDriver(PickFirstCustomer)
+            Global.StringTracerPC.My.MyProject.Forms.frmMain.Show()
+            Dim f As New frmWariate
+            f.Show()
+            f.btnKokyaku.PerformClick()
+            f.rdoKaijyo.Checked = True
+            f.btnDisp.PerformClick()
+            f.btnAllSelect.PerformClick()
+            dlg.Confirm = True
+            f.btnAction.PerformClick()
+            Assert.StartsWith(Lines()(110) & Lines()(121) & "0930VA01.CSV", f.lblMsg.Text)
+            Assert.Equal(1, f.GridIchiran.RowCount)
+            Assert.Contains("""0930VA01.CSV""", File.ReadAllText(TestEnv.Root & "DATA/DATA.CSV"))
+        End Using
+    End Sub
 End Class

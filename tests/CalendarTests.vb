@@ -2,8 +2,8 @@ Public Class CalendarTests
     Private Shared ReadOnly dtLast As Date = Today.AddDays(1 - Today.Day).AddMonths(-1)   ' 1st of last month
 
     ' Measurements on the 3rd and 28th of last month, and one on the 3rd of the month before.
-    Private Shared Sub WriteMeasurements()
-        TestEnv.Reset()
+    Private Shared Sub WriteMeasurements(Optional ByVal sLanguage As String = "ja")
+        TestEnv.Reset(sLanguage)
         TestEnv.WriteTable("DATA.CSV",
             {"00000001", dtLast.AddDays(2).ToString("yyyyMMdd"), "1030VA01.CSV", "VA"},
             {"00000002", dtLast.AddDays(27).ToString("yyyyMMdd"), "1100P101.CSV", "P1"},
@@ -41,26 +41,44 @@ Public Class CalendarTests
     End Sub
 
     <Fact>
-    Public Sub DataMaintenanceListsByThePickedDay()
+    Public Sub DaysAreMarkedForOneCustomerToo()
         WriteMeasurements()
+        Dim sMark(30) As String
+        Assert.True(New clsDataAccess().GetKeisokuMonth("00000001", "", sMark, Global.StringTracerPC.My.MyProject.Forms.frmMain.sArrSokutei))
+        Assert.Equal("●", sMark(2))
+        Assert.Null(sMark(27))
+    End Sub
+
+    ' In English the dates show as MM-dd-yyyy, also where the machine writes the day first.
+    <Theory>
+    <InlineData("ja", "ja-JP")>
+    <InlineData("en-us", "en-GB")>
+    Public Sub DataMaintenanceListsByThePickedDay(ByVal sLanguage As String, ByVal sCulture As String)
+        Dim ciSaved = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(sCulture)
+        WriteMeasurements(sLanguage)
         Dim dates As New List(Of String)
-        Using New DialogDriver(Sub(f)
-                                   ' Run outside the driver's tick, so the driver can answer the calendar this opens.
-                                   Dim h = CType(f, frmDataHosyu)
-                                   h.BeginInvoke(Sub()
-                                                     h.btnSokuteiShow.PerformClick()
-                                                     h.btnDisp.PerformClick()
-                                                     dates.AddRange(h.GridIchiran.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(4).Value)))
-                                                     h.Close()
-                                                 End Sub)
-                               End Sub,
-                               Sub(f)
-                                   PickLastMonthDay(CType(f, dlgCalendar), 3)
-                                   CType(f, dlgCalendar).OK_Button.PerformClick()
-                               End Sub)
-            Global.StringTracerPC.My.MyProject.Forms.frmMain.btnDataHosyu.PerformClick()
-        End Using
-        Assert.Contains(dtLast.AddDays(2).ToString("yyyy/MM/dd"), dates)
-        Assert.DoesNotContain(dtLast.AddDays(27).ToString("yyyy/MM/dd"), dates)
+        Try
+            Using New DialogDriver(Sub(f)
+                                       ' Run outside the driver's tick, so the driver can answer the calendar this opens.
+                                       Dim h = CType(f, frmDataHosyu)
+                                       h.BeginInvoke(Sub()
+                                                         h.btnSokuteiShow.PerformClick()
+                                                         h.btnDisp.PerformClick()
+                                                         dates.AddRange(h.GridIchiran.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(4).Value)))
+                                                         h.Close()
+                                                     End Sub)
+                                   End Sub,
+                                   Sub(f)
+                                       PickLastMonthDay(CType(f, dlgCalendar), 3)
+                                       CType(f, dlgCalendar).OK_Button.PerformClick()
+                                   End Sub)
+                Global.StringTracerPC.My.MyProject.Forms.frmMain.btnDataHosyu.PerformClick()
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = ciSaved
+        End Try
+        Assert.Contains(clsLanguage.DirDateToDispString(dtLast.AddDays(2).ToString("yyyyMMdd")), dates)
+        Assert.DoesNotContain(clsLanguage.DirDateToDispString(dtLast.AddDays(27).ToString("yyyyMMdd")), dates)
     End Sub
 End Class

@@ -4,7 +4,8 @@ Public Class GraphTests
     ' A customer (panel PNL-1) with a VA file (ST1-ST3, one blank current cell), a VA file over two
     ' days (ST1), a P1 file at 1000 W/m2 and 25 ℃ and a P1 file at 800 W/m2 and 45 ℃ (ST1 and ST2,
     ' ST2 with twice the current);
-    ' another customer's P1 measurement is registered too.
+    ' another customer's P1 measurement is registered too, and a P1 measurement whose customer is not
+    ' in the customer list.
     Private Shared Sub WriteMeasurements()
         TestEnv.Reset()
         TestEnv.WriteTable("USER.CSV", {"00000001", "青空太陽", "ｱｵｿﾗ", "", "", "", "", "", "", "0001", "PNL-1", "", "20240101", "20240101"},
@@ -16,7 +17,8 @@ Public Class GraphTests
             {"00000001", "20240510", "1200P101.CSV", "P1"},
             {"00000001", "20240511", "1200P102.CSV", "P1"},
             {"00000001", "20240513", "2300VA02.CSV", "VA"},
-            {"00000002", "20240512", "0900P101.CSV", "P1"})
+            {"00000002", "20240512", "0900P101.CSV", "P1"},
+            {"00000003", "20240512", "1300P103.CSV", "P1"})
         WriteCsv("20240509", "1000VA01.CSV", "ストリング電圧測定,ストリング電流測定", "日射量,850,温度,45,天気,晴",
                  ",ST1,,,ST2,,,ST3,,,,,,,", "時刻,V,A,W,V,A,W,V,A,W,,,,,",
                  "2024/05/09 10:00:00,300,8,2400,301,7,2107,302,6,1812,,,,,",
@@ -180,28 +182,38 @@ Public Class GraphTests
         Using g = OpenGraphScreen()
             g.chkHikaku.Checked = True
             DoubleClickFile(g.GridKihon, "1200P101.CSV")
-            Assert.Equal(2, g.GridHikaku.RowCount)
+            ' the last one's customer is not in the customer list: no name
+            Assert.Equal({"青空太陽", "川田", ""}, g.GridHikaku.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)))
             g.chkKokyaku.Checked = True
             DoubleClickFile(g.GridKihon, "1200P101.CSV")
             Assert.Equal({"1200P102.CSV"}, g.GridHikaku.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(6).Value)))
         End Using
     End Sub
 
+    ' Goes back to May 2024 and picks the given day.
+    Private Shared Function PickMay2024Day(ByVal iDay As Integer) As Action(Of dlgCalendar)
+        Return Sub(c As dlgCalendar)
+                   For i = 1 To (Today.Year - 2024) * 12 + Today.Month - 5
+                       c.btnBefore.PerformClick()
+                   Next
+                   c.GridCalendar.CurrentCell = c.GridCalendar.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).First(Function(cell) Equals(cell.Tag, iDay))
+                   c.OK_Button.PerformClick()
+               End Sub
+    End Function
+
     <Fact>
     Public Sub MeasurementsAreListedByTheDatePickedInTheCalendar()
         WriteMeasurements()
         Using g As New frmGraph
             g.Show()
-            Using New DialogDriver(Sub(c As dlgCalendar)
-                                       For i = 1 To (Today.Year - 2024) * 12 + Today.Month - 5
-                                           c.btnBefore.PerformClick()
-                                       Next
-                                       c.GridCalendar.CurrentCell = c.GridCalendar.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).First(Function(cell) Equals(cell.Tag, 10))
-                                       c.OK_Button.PerformClick()
-                                   End Sub)
+            Using New DialogDriver(PickMay2024Day(10), PickMay2024Day(12))
                 g.btnKeisokuShow.PerformClick()
+                Assert.Equal({"1200P101.CSV"}, g.GridKihon.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(6).Value)))
+
+                ' A measurement whose customer is not in the list shows no customer name
+                g.btnKeisokuShow.PerformClick()
+                Assert.Equal({"", "川田"}, g.GridKihon.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)))
             End Using
-            Assert.Equal({"1200P101.CSV"}, g.GridKihon.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(6).Value)))
         End Using
     End Sub
 End Class

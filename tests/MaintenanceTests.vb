@@ -8,7 +8,7 @@ Public Class MaintenanceTests
         Return {sCode, sName, sKana, "", "", "", "", "", "", sMaker, sKata, "", "", ""}
     End Function
 
-    ''' <summary>A click on a tab's header, which the dialogs take through TabList.Click.</summary>
+    ''' <summary>A click on a tab's header: the tab is selected, then clicked.</summary>
     Private Shared Sub ClickTab(ByVal tc As TabControl, ByVal iIndex As Integer)
         tc.SelectedIndex = iIndex
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tc, {EventArgs.Empty})
@@ -27,7 +27,7 @@ Public Class MaintenanceTests
         TestEnv.Reset()
         TestEnv.WriteTable("USER.CSV", Customer("0001", "青木", "ｱｵｷ"), Customer("0002", "加藤", "ｶﾄｳ"), Customer("0003", "木村", "ｷﾑﾗ"))
         Using dlg As New DialogDriver(Sub(d As dlgKokyaku)
-                                          ClickTab(d.TabList, 1)
+                                          d.TabList.SelectedIndex = 1   ' by the keyboard: no click
                                           Assert.Equal({"加藤", "木村"}, d.lstKanaKA.Items.Cast(Of String)())
                                           d.lstKanaKA.SelectedIndex = 1
                                           d.OK_Button.PerformClick()
@@ -58,7 +58,7 @@ Public Class MaintenanceTests
         TestEnv.Reset()
         TestEnv.WriteTable("USER.CSV", Customer("0001", "青木", "ｱｵｷ"), Customer("0007", "加藤", "ｶﾄｳ"))
         TestEnv.WriteTable("DATA.CSV", {"0001", "20261201", "0930VA01.CSV", "VA"})
-        Using dlg As New DialogDriver(PickFirstCustomer, PickFirstCustomer)
+        Using dlg As New DialogDriver(PickFirstCustomer, PickFirstCustomer, PickFirstCustomer)
             Dim f = OpenMaintenance()
             f.btnSinki.PerformClick()
             Assert.Equal("0008", f.txtKokyakuCode.Text)
@@ -76,6 +76,14 @@ Public Class MaintenanceTests
             f.txtJyuusyo.Text = "東京都"
             f.btnSave.PerformClick()
             Assert.StartsWith("""0001"",""青木"",""ｱｵｷ"","""","""",""東京都"",", Table("USER.CSV")(0))
+
+            ' A name with quotes reads back as it was typed
+            f.btnKokyaku.PerformClick()
+            f.txtKokyakuName.Text = "青木 ""本店"""
+            f.btnSave.PerformClick()
+            Dim m = Global.StringTracerPC.My.MyProject.Forms.frmMain
+            Assert.True(m.fReadData(""))
+            Assert.Equal("青木 ""本店""", CType(m.sArrKokyaku(0), clsDefine.KOKYAKU).sKokyakuName)
 
             f.btnKokyaku.PerformClick()
             f.btnDelete.PerformClick()
