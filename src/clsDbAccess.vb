@@ -65,8 +65,7 @@ Public Class clsDbAccess
         End If
         poSQLCol.Add(asSQL)
 
-        Dim bResult As Boolean = True
-        Return bResult
+        Return True
 
     End Function
 

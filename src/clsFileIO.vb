@@ -44,8 +44,7 @@ Public Class clsFileIO
             ' AllDirectories searches the whole tree, not just direct children. sDirOut is
             ' left unchanged on failure. The path is searched without its trailing "\", so that
             ' each result is the path, one separator and the name, as callers cut it.
-            Dim sResult As String() = System.IO.Directory.GetDirectories(sDir.TrimEnd("\"c), sWildCard, IO.SearchOption.AllDirectories)
-            sDirOut = sResult
+            sDirOut = System.IO.Directory.GetDirectories(sDir.TrimEnd("\"c), sWildCard, IO.SearchOption.AllDirectories)
             pfGetDirs = True
 
         Catch ex As Exception
@@ -135,8 +134,7 @@ Public Class clsFileIO
 
             'コピー元のディレクトリにあるファイルコピー
             Dim srcFilePath As String
-            Dim sResult As String() = System.IO.Directory.GetFiles(sDirFrom)
-            For Each srcFilePath In sResult
+            For Each srcFilePath In System.IO.Directory.GetFiles(sDirFrom)
                 ' Files of the same name already in the destination are overwritten.
                 System.IO.File.Copy( _
                         srcFilePath, _
@@ -145,8 +143,7 @@ Public Class clsFileIO
 
             'コピー元のディレクトリにあるディレクトリについて、再帰的にコピー
             Dim srcDirPath As String
-            Dim sResult2 As String() = System.IO.Directory.GetDirectories(sDirFrom)
-            For Each srcDirPath In sResult2
+            For Each srcDirPath In System.IO.Directory.GetDirectories(sDirFrom)
                 ' Each nested call catches its own errors and shows its own message. When it
                 ' fails, copying stops here and this call returns False too.
                 If Not pfCopyDir(srcDirPath, sDirTo & _
@@ -177,8 +174,7 @@ Public Class clsFileIO
         Try
             ' The search covers the whole tree below sDir. sFileOut is left unchanged on
             ' failure. As in pfGetDirs, the path is searched without its trailing "\".
-            Dim sResult As String() = System.IO.Directory.GetFiles(sDir.TrimEnd("\"c), sWildCard, IO.SearchOption.AllDirectories)
-            sFileOut = sResult
+            sFileOut = System.IO.Directory.GetFiles(sDir.TrimEnd("\"c), sWildCard, IO.SearchOption.AllDirectories)
             pfGetFiles = True
 
         Catch ex As Exception
@@ -298,15 +294,15 @@ Public Class clsFileIO
                             ' stays unallocated, and the first value written below throws.
                             Select Case sType
                                 Case "VA"
-                                    ReDim csvData.tData(l - 6).fData(15 - 1)
+                                    ReDim csvData.tData(l - 6).fData(clsDefine.P_ColumVA)
                                 Case "VV"
-                                    ReDim csvData.tData(l - 6).fData(15 - 1)
+                                    ReDim csvData.tData(l - 6).fData(clsDefine.P_ColumVV)
                                 Case "AA"
-                                    ReDim csvData.tData(l - 6).fData(15 - 1)
+                                    ReDim csvData.tData(l - 6).fData(clsDefine.P_ColumAA)
                                 Case "P1"
-                                    ReDim csvData.tData(l - 6).fData(18 - 1)
+                                    ReDim csvData.tData(l - 6).fData(clsDefine.P_ColumP1)
                                 Case "P2"
-                                    ReDim csvData.tData(l - 6).fData(18 - 1)
+                                    ReDim csvData.tData(l - 6).fData(clsDefine.P_ColumP2)
                             End Select
 
                             If l = 6 Then

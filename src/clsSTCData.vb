@@ -71,8 +71,8 @@ Public Class clsSTCData
     ''' コンストラクタ
     ''' </summary>
     ''' <param name="fields">DBレコードデータ配列</param>
-    ''' <param name="stIdex">DB読込開始インデックス</param>
-    Public Sub New(ByVal fields As String(), Optional ByVal stIdex As Integer = 0)
+    ''' <param name="stIndex">DB読込開始インデックス</param>
+    Public Sub New(ByVal fields As String(), Optional ByVal stIndex As Integer = 0)
 
         Me.mState = False
         Me.mNo = 0
@@ -93,10 +93,10 @@ Public Class clsSTCData
 
         ' フィールド数の確認
         ' ｽﾀｰﾄｲﾝﾃﾞｯｸｽ考慮後
-        Dim x = fields.Length - stIdex
+        Dim x = fields.Length - stIndex
 
         ' レコードフィールド数に満たない場合
-        If x < Me.STC_FIELDS_CNT Then Return
+        If x < STC_FIELDS_CNT Then Return
 
         ' フィールドデータ型確認
         For i As Integer = 0 To x - 1
@@ -109,35 +109,35 @@ Public Class clsSTCData
                 Case 0, 5, 6
                     ' 数
                     Dim n As Integer
-                    If Not Integer.TryParse(fields(i + stIdex), n) Then Return
+                    If Not Integer.TryParse(fields(i + stIndex), n) Then Return
 
                 Case 1, 2, 3, 4, 7, 8, 10, 11
                     ' 実数
                     Dim d As Double
-                    If Not Double.TryParse(fields(i + stIdex), d) Then Return
+                    If Not Double.TryParse(fields(i + stIndex), d) Then Return
 
             End Select
 
         Next
 
         ' プロパティにセット
-        Me.mNo = Integer.Parse(fields(0 + stIdex))
+        Me.mNo = Integer.Parse(fields(0 + stIndex))
 
-        Me.mAlpha = Double.Parse(fields(1 + stIdex))
-        Me.mBeta = Double.Parse(fields(2 + stIdex))
-        Me.mTyokuretu = Double.Parse(fields(3 + stIdex))
+        Me.mAlpha = Double.Parse(fields(1 + stIndex))
+        Me.mBeta = Double.Parse(fields(2 + stIndex))
+        Me.mTyokuretu = Double.Parse(fields(3 + stIndex))
 
-        Me.mKyokusen = Double.Parse(fields(4 + stIdex))
+        Me.mKyokusen = Double.Parse(fields(4 + stIndex))
 
-        Me.mTyokuretuNum = Integer.Parse(fields(5 + stIdex))
-        Me.mHeiretuNum = Integer.Parse(fields(6 + stIdex))
+        Me.mTyokuretuNum = Integer.Parse(fields(5 + stIndex))
+        Me.mHeiretuNum = Integer.Parse(fields(6 + stIndex))
 
-        Me.mIsc = Double.Parse(fields(7 + stIdex))
-        Me.mVoc = Double.Parse(fields(8 + stIdex))
+        Me.mIsc = Double.Parse(fields(7 + stIndex))
+        Me.mVoc = Double.Parse(fields(8 + stIndex))
 
-        Me.mModule = fields(9 + stIdex)
-        Me.mIpm = Double.Parse(fields(10 + stIdex))
-        Me.mVpm = Double.Parse(fields(11 + stIdex))
+        Me.mModule = fields(9 + stIndex)
+        Me.mIpm = Double.Parse(fields(10 + stIndex))
+        Me.mVpm = Double.Parse(fields(11 + stIndex))
 
         ' State turns True only once all twelve fields have been read. On a null, short or
         ' unparsable record it stays False.

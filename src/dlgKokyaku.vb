@@ -139,12 +139,10 @@ Public Class dlgKokyaku
                                                                                                            lstKanaRA.SelectedIndexChanged, lstKanaWA.SelectedIndexChanged, _
                                                                                                            lstEng.SelectedIndexChanged, lstNum.SelectedIndexChanged
         Dim objLst As New ListBox
-        Dim sCtlName As String
-        sCtlName = CType(sender, ListBox).Name
 
         ' The names must match the designer Name values. If a name does not match, objLst stays an
         ' empty ListBox with index -1 and nothing is stored.
-        Select Case sCtlName
+        Select Case CType(sender, ListBox).Name
             Case "lstKanaA"
                 objLst = lstKanaA
             Case "lstKanaKA"
