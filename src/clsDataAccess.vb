@@ -309,9 +309,9 @@ Public Class clsDataAccess
     ''    　　　　sArrSokutei_data　測定日が入っている
     ''         sKeisoku_date(ACS,006)
     ''----------------------------------------------------
-    Public Function ChkKeisokuKanri(ByVal sDir As String, ByVal sName As String, ByRef sKokyakuName As String, _
+    Public Function ChkKeisokuKanri(ByVal sDir As String, ByVal sName As String, ByRef sKokyakuCode As String, _
                                     ByRef sArrSokutei As ArrayList) As Boolean
-        ' On a match, sKokyakuName receives that entry's sCode. With no match it keeps the
+        ' On a match, sKokyakuCode receives that entry's sCode. With no match it keeps the
         ' caller's value and False is returned.
         Dim bRtn As Boolean = False
 
@@ -320,7 +320,7 @@ Public Class clsDataAccess
         For i = 0 To sArrSokutei.Count - 1
             sKeisoku_data = CType(sArrSokutei(i), KEISOKU_DATA)
             If sDir = sKeisoku_data.sKeisokubi And sName = sKeisoku_data.sFileName Then
-                sKokyakuName = sKeisoku_data.sCode
+                sKokyakuCode = sKeisoku_data.sCode
                 bRtn = True
                 Exit For
             End If
@@ -553,7 +553,7 @@ Public Class clsDataAccess
         If sKanriNo.Trim = "" Then
             ' Results selected by date: LanguageType 0 orders them by kana name, then date; any
             ' other value orders them by name, then date.
-            If clsLanguage.LanguageType.Equals(0) Then
+            If clsLanguage.LanguageType.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
                 Array.Sort(tKeisoku, New clsCompare_KEISOKU_KanaName_keisokubi_ASC())
             Else
                 Array.Sort(tKeisoku, New clsCompare_KEISOKU_Name_keisokubi_ASC())
@@ -991,21 +991,21 @@ Public Class clsDataAccess
     ''----------------------------------------------------
     ''　機能：顧客情報の更新
     ''　引数：tKokyaku --- 顧客情報
-    ''　　　　sArrKokyoku --- 顧客リスト
+    ''　　　　sArrKokyaku --- 顧客リスト
     ''　　　　sMsg --- エラーメッセージ
     ''　戻値：True:正常:False:エラー
     ''　備考：
     ''----------------------------------------------------
     Public Function UpdateKokyaku(ByVal tKokyaku As KOKYAKU, _
-                                  ByRef sArrKokyoku As ArrayList, _
+                                  ByRef sArrKokyaku As ArrayList, _
                                   ByRef sMsg As String) As Boolean
 
         Dim sParam As String = ""
         Dim bRtn As Boolean = False
         ' The list is changed in memory first. If the save then fails, False is returned but
-        ' sArrKokyoku keeps the change.
-        If SetKokyakuInfo(tKokyaku, sArrKokyoku) Then
-            If SaveKokyakuTbl(sArrKokyoku) Then
+        ' sArrKokyaku keeps the change.
+        If SetKokyakuInfo(tKokyaku, sArrKokyaku) Then
+            If SaveKokyakuTbl(sArrKokyaku) Then
                 bRtn = True
             End If
         End If
@@ -1050,17 +1050,17 @@ Public Class clsDataAccess
     ''----------------------------------------------------
     ''　機能：顧客情報の新規追加の場合、顧客コードの採番（コード最大値の取得）
     ''　引数：sCode --- 顧客コード最大値
-    ''　　　　sArrKokyoku --- 顧客リスト
+    ''　　　　sArrKokyaku --- 顧客リスト
     ''　戻値：True:正常:False:エラー
     ''　備考：
     ''----------------------------------------------------
-    Public Function GetKokyakuMaxCode(ByRef sCode As String, ByRef sArrKokyoku As ArrayList) As Boolean
+    Public Function GetKokyakuMaxCode(ByRef sCode As String, ByRef sArrKokyaku As ArrayList) As Boolean
         Dim bRtn As Boolean = False
         Dim i As Integer
         Dim iMax As Integer = 0
         Dim sKokyakuData As KOKYAKU
-        For i = 0 To sArrKokyoku.Count - 1
-            sKokyakuData = CType(sArrKokyoku(i), KOKYAKU)
+        For i = 0 To sArrKokyaku.Count - 1
+            sKokyakuData = CType(sArrKokyaku(i), KOKYAKU)
             ' Every sKokyakuNo must parse as an Integer; Integer.Parse throws on a blank or
             ' non-numeric code.
             If iMax < Integer.Parse(sKokyakuData.sKokyakuNo) Then

@@ -123,7 +123,7 @@ Public Class frmMaintenance
         Me.FormBorderStyle = FormBorderStyle.FixedSingle
 
         ' The kana name field and its required mark are shown only for language type 0.
-        If Not clsLanguage.LanguageType.Equals(0) Then
+        If Not clsLanguage.LanguageType.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
             Me.Label31.Visible = False
             Me.Label4.Visible = False
 
@@ -141,7 +141,7 @@ Public Class frmMaintenance
 
         ' Length limits depend on the language type, for example a postal code of 7 characters for
         ' type 0 and 9 otherwise.
-        If clsLanguage.LanguageType.Equals(0) Then
+        If clsLanguage.LanguageType.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
             Me.txtYuubinbangou.MaxLength = 7
             Me.txtJyuusyo.MaxLength = 50
             Me.txtTel1.MaxLength = 11
@@ -248,7 +248,7 @@ Public Class frmMaintenance
         ' Cancel, and nothing is loaded.
         Select Case clsLanguage.LanguageType
 
-            Case 0
+            Case clsLanguage.LanguageKind.Japanese
 
                 ' Places the dialog 150 pixels below and 25 pixels right of this form's top-left
                 ' corner.
@@ -261,7 +261,7 @@ Public Class frmMaintenance
                 jstrKokyakuName = frmlocaldlgKokyaku.sKokyakuName
                 jstrKokyakuCode = frmlocaldlgKokyaku.sKokyakuCode
 
-            Case 1
+            Case clsLanguage.LanguageKind.English_US
 
                 frmlocaldlgKokyakuEN.pbTop = Me.Top + 150
                 frmlocaldlgKokyakuEN.pbLeft = Me.Left + 25
@@ -277,7 +277,7 @@ Public Class frmMaintenance
 
         If eResult = Windows.Forms.DialogResult.OK Then
 
-            Me.ClearKotyakuTable(jtblKokyaku)
+            Me.ClearKokyakuTable(jtblKokyaku)
 
             ' A blank name from the dialog is ignored, and the current screen is kept after being
             ' cleared.
@@ -325,7 +325,7 @@ Public Class frmMaintenance
         Me.mMaintenanceMode_Kokyaku = MaintenanceMode.Insert
         Me.lblModeKok.Text = clsLanguage.LanguageItemList(172)
 
-        Me.ClearKotyakuTable(jtblKokyaku)
+        Me.ClearKokyakuTable(jtblKokyaku)
         Me.SetTableToGamen(jtblKokyaku)
 
         Me.sArrMakerName.Clear()
@@ -427,7 +427,7 @@ Public Class frmMaintenance
         Me.mMaintenanceMode_Kokyaku = MaintenanceMode.Update
         Me.lblModeKok.Text = clsLanguage.LanguageItemList(173)
 
-        Me.ClearKotyakuTable(jtblKokyaku)
+        Me.ClearKokyakuTable(jtblKokyaku)
         Me.SetTableToGamen(jtblKokyaku)
     End Sub
 
@@ -454,7 +454,7 @@ Public Class frmMaintenance
                     Exit Sub
                 End If
 
-                Me.ClearKotyakuTable(jtblKokyaku)
+                Me.ClearKokyakuTable(jtblKokyaku)
                 Me.SetTableToGamen(jtblKokyaku)
 
 
@@ -480,7 +480,7 @@ Public Class frmMaintenance
 
                         If jClsDA.DeleteKokyakuInf(Me.txtKokyakuCode.Text.Trim, frmMain.sArrKokyaku) = True Then
 
-                            Me.ClearKotyakuTable(jtblKokyaku)
+                            Me.ClearKokyakuTable(jtblKokyaku)
                             Me.SetTableToGamen(jtblKokyaku)
 
                         Else
@@ -862,7 +862,7 @@ Public Class frmMaintenance
 
         ' Outside language type 0 the kana box is hidden, so the upper-cased customer name is
         ' stored as the kana name instead.
-        If clsLanguage.LanguageType.Equals(0) Then
+        If clsLanguage.LanguageType.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
             tblKokyaku.sKanaName = Me.txtNameKana.Text
         Else
             tblKokyaku.sKanaName = Me.txtKokyakuName.Text.Trim.ToUpper
@@ -896,7 +896,7 @@ Public Class frmMaintenance
         Me.txtKokyakuCode.Text = tblKokyaku.sKokyakuNo
         Me.txtKokyakuName.Text = tblKokyaku.sKokyakuName
 
-        If clsLanguage.LanguageType.Equals(0) Then
+        If clsLanguage.LanguageType.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
             Me.txtNameKana.Text = tblKokyaku.sKanaName
         End If
 
@@ -945,7 +945,7 @@ Public Class frmMaintenance
     ''' Besides blanking the record, this refills cmbMaker, clears the models, and empties the
     ''' read-only coefficient boxes shown for the customer.
     ''' </summary>
-    Private Sub ClearKotyakuTable(ByRef tblKokyaku As KOKYAKU)
+    Private Sub ClearKokyakuTable(ByRef tblKokyaku As KOKYAKU)
 
         tblKokyaku.sKokyakuNo = ""
         tblKokyaku.sKokyakuName = ""
@@ -981,7 +981,7 @@ Public Class frmMaintenance
     ''' </summary>
     Private Function CheckKokyakuData(ByRef tblKokyaku As KOKYAKU) As Boolean
         Dim bcheckret As Boolean = False
-        Dim stravrestr As String
+        Dim strKanaName As String
         Dim sHenkan As String
         Dim jIntCount As Integer
 
@@ -995,7 +995,7 @@ Public Class frmMaintenance
             Me.MsgOut(Me.lblMsgKok, "ERR", clsLanguage.LanguageItemList(230))
             GoTo CheckKokyakuDataExit
 
-        ElseIf clsLanguage.LanguageType.Equals(0) Then
+        ElseIf clsLanguage.LanguageType.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
 
             If tblKokyaku.sKanaName.Trim() = "" Then
 
@@ -1006,41 +1006,41 @@ Public Class frmMaintenance
                 ' Kana name rule: after optional width narrowing and upper-casing, only half-width
                 ' katakana (ｦ to ﾟ), A to Z, 0 to 9 and spaces are allowed. The name must not
                 ' start with a space. The cleaned form replaces the typed text.
-                stravrestr = tblKokyaku.sKanaName
+                strKanaName = tblKokyaku.sKanaName
 
                 ' Full-width input is narrowed only when the OS language type is 0. Otherwise
                 ' full-width characters fail the range check below.
-                If clsLanguage.LanguageType_OS.Equals(0) Then
-                    stravrestr = StrConv(tblKokyaku.sKanaName, vbNarrow)
+                If clsLanguage.LanguageType_OS.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
+                    strKanaName = StrConv(tblKokyaku.sKanaName, vbNarrow)
 
                 End If
 
-                stravrestr = stravrestr.ToUpper
+                strKanaName = strKanaName.ToUpper
 
                 ' An all-blank name never reaches here, because the Trim check above already
                 ' rejected it, so Substring(0, 1) always has a character.
-                If stravrestr.Substring(0, 1) = " " Then
+                If strKanaName.Substring(0, 1) = " " Then
 
                     Me.MsgOut(Me.lblMsgKok, "ERR", clsLanguage.LanguageItemList(232))
                     GoTo CheckKokyakuDataExit
 
                 End If
 
-                For jIntCount = 0 To stravrestr.Length - 1
+                For jIntCount = 0 To strKanaName.Length - 1
 
-                    If (stravrestr.Substring(jIntCount, 1) < "ｦ" Or stravrestr.Substring(jIntCount, 1) > "ﾟ") _
-                        And (stravrestr.Substring(jIntCount, 1) < "A" Or stravrestr.Substring(jIntCount, 1) > "Z") _
-                        And (stravrestr.Substring(jIntCount, 1) < "0" Or stravrestr.Substring(jIntCount, 1) > "9") _
-                        And (stravrestr.Substring(jIntCount, 1) <> " ") Then
+                    If (strKanaName.Substring(jIntCount, 1) < "ｦ" Or strKanaName.Substring(jIntCount, 1) > "ﾟ") _
+                        And (strKanaName.Substring(jIntCount, 1) < "A" Or strKanaName.Substring(jIntCount, 1) > "Z") _
+                        And (strKanaName.Substring(jIntCount, 1) < "0" Or strKanaName.Substring(jIntCount, 1) > "9") _
+                        And (strKanaName.Substring(jIntCount, 1) <> " ") Then
 
-                        Me.MsgOut(Me.lblMsgKok, "ERR", clsLanguage.LanguageItemList(233) & stravrestr.Substring(jIntCount, 1))
+                        Me.MsgOut(Me.lblMsgKok, "ERR", clsLanguage.LanguageItemList(233) & strKanaName.Substring(jIntCount, 1))
                         GoTo CheckKokyakuDataExit
 
                     End If
 
                 Next jIntCount
 
-                tblKokyaku.sKanaName = stravrestr
+                tblKokyaku.sKanaName = strKanaName
 
             End If
 
@@ -1068,7 +1068,7 @@ Public Class frmMaintenance
         ' the on-screen note that "－" is not needed.
         If tblKokyaku.sYuubin.Trim() <> "" Then
             sHenkan = tblKokyaku.sYuubin
-            If clsLanguage.LanguageType_OS.Equals(0) Then
+            If clsLanguage.LanguageType_OS.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
                 sHenkan = StrConv(tblKokyaku.sYuubin, vbNarrow)
             End If
 
@@ -1087,7 +1087,7 @@ Public Class frmMaintenance
 
         If tblKokyaku.sTel1.Trim() <> "" Then
             sHenkan = tblKokyaku.sTel1
-            If clsLanguage.LanguageType_OS.Equals(0) Then
+            If clsLanguage.LanguageType_OS.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
                 sHenkan = StrConv(tblKokyaku.sTel1, vbNarrow)
             End If
 
@@ -1108,7 +1108,7 @@ Public Class frmMaintenance
         If tblKokyaku.sTel2.Trim() <> "" Then
             sHenkan = tblKokyaku.sTel2
 
-            If clsLanguage.LanguageType_OS.Equals(0) Then
+            If clsLanguage.LanguageType_OS.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
                 sHenkan = StrConv(tblKokyaku.sTel2, vbNarrow)
             End If
 
@@ -1128,7 +1128,7 @@ Public Class frmMaintenance
 
         If tblKokyaku.sMail.Trim() <> "" Then
             sHenkan = tblKokyaku.sMail
-            If clsLanguage.LanguageType_OS.Equals(0) Then
+            If clsLanguage.LanguageType_OS.Equals(CInt(clsLanguage.LanguageKind.Japanese)) Then
                 sHenkan = StrConv(tblKokyaku.sMail, vbNarrow)
             End If
 
@@ -1157,11 +1157,7 @@ CheckKokyakuDataExit:
     End Function
     Private Sub TabMaintenance_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabMaintenance.SelectedIndexChanged
 
-        Dim tcontwk As TabControl
-
-        tcontwk = CType(sender, TabControl)
-
-        Select Case tcontwk.SelectedIndex
+        Select Case CType(sender, TabControl).SelectedIndex
 
             Case 0
 
