@@ -204,7 +204,7 @@ Public Class frmDataHosyu
         Select Case clsLanguage.LanguageType
             ' LanguageType 0 shows dlgKokyaku and 1 shows dlgKokyakuEN. For any other value no
             ' dialog appears and DlogRes stays Cancel, so only the date label below is cleared.
-            Case 0
+            Case clsLanguage.LanguageKind.Japanese
                 ' 顧客アドレスを取得
                 frmDiag.pbTop = Me.Top + 125    'ボタンの少し下にフォームを移動
                 frmDiag.pbLeft = Me.Left + 25
@@ -212,7 +212,7 @@ Public Class frmDataHosyu
                 DlogRes = frmDiag.DialogResult
                 sKokyakuName = frmDiag.sKokyakuName
                 sKokyakuCode = frmDiag.sKokyakuCode
-            Case 1
+            Case clsLanguage.LanguageKind.English_US
                 frmDiagEN.pbTop = Me.Top + 125    'ボタンの少し下にフォームを移動
                 frmDiagEN.pbLeft = Me.Left + 25
                 frmDiagEN.ShowDialog()
@@ -306,7 +306,7 @@ JUMP_EXIT:
         Dim sDirArr() As String = {""}
         Dim sFileArr() As String = {""}
         Dim sKokyakuCode As String      '顧客番号
-        Dim sTims As String
+        Dim sKind As String
         Dim sDateStr As String          '日付変換用
         Dim iIdx As Integer
         Dim iDRow As DataGridViewRow
@@ -391,12 +391,12 @@ JUMP_EXIT:
                 .Cells(5).Value = sFileArr(iIdx).Substring(0, 2) & ":" & sFileArr(iIdx).Substring(2, 2)
 
                 ' データ種別
-                sTims = sFileArr(iIdx).Substring(sFileArr(iIdx).Length - 8, 2)
+                sKind = sFileArr(iIdx).Substring(sFileArr(iIdx).Length - 8, 2)
                 .Cells(6).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                 ' The index found in clsDef.P_CsvKind is used directly in
                 ' clsLanguage.P_CsvKindName, so both arrays must list the kinds in the same order.
                 ' An unknown code shows a blank kind.
-                iKind = Array.IndexOf(clsDef.P_CsvKind, sTims)
+                iKind = Array.IndexOf(clsDef.P_CsvKind, sKind)
                 If iKind >= 0 Then
                     .Cells(6).Value = clsLanguage.P_CsvKindName(iKind)
                 Else
@@ -435,8 +435,8 @@ JUMP_EXIT:
         Dim cnt As Integer
         Dim iKind As Integer
         Dim iCntF As Integer
-        Dim sKokyakuCode As String
-        Dim sTims As String
+        Dim sDatePath As String
+        Dim sKind As String
         Dim sDirArr() As String = {""}
         Dim sFileArr() As String = {""}
         Dim sFiles() As String = {""}
@@ -467,14 +467,14 @@ JUMP_EXIT:
         ' グリッドビューに追加
         cnt = 0
         For iCntF = 0 To sDirArr.Length - 1
-            ' Here sKokyakuCode holds the date folder path, not a customer code.
-            sKokyakuCode = sFolder & sDirArr(iCntF) & "\"
-            If clsfl.pfGetFiles(sKokyakuCode, "????????.CSV", sFiles) Then
+            ' Here sDatePath holds the date folder path.
+            sDatePath = sFolder & sDirArr(iCntF) & "\"
+            If clsfl.pfGetFiles(sDatePath, "????????.CSV", sFiles) Then
                 iTmp = 0
                 For ii = 0 To sFiles.Length - 1
                     ' Keeps only names exactly 12 characters longer than the folder path, that is
                     ' eight characters plus ".CSV".
-                    If sFiles(ii).Length = sKokyakuCode.Length + 12 Then
+                    If sFiles(ii).Length = sDatePath.Length + 12 Then
                         ' sFileArr is reused across folders and may keep stale entries from an
                         ' earlier, longer folder; only the first iTmp entries belong to the
                         ' current folder.
@@ -484,7 +484,7 @@ JUMP_EXIT:
                     End If
                 Next
                 For ii = 0 To iTmp - 1
-                    sFileArr(ii) = sFileArr(ii).Substring(sKokyakuCode.Length, 12)
+                    sFileArr(ii) = sFileArr(ii).Substring(sDatePath.Length, 12)
                 Next
 
                 For ii = 0 To iTmp - 1
@@ -513,9 +513,9 @@ JUMP_EXIT:
                         .Cells(5).Value = sFileArr(ii).Substring(0, 2) & ":" & sFileArr(ii).Substring(2, 2)
 
                         ' データ種別
-                        sTims = sFileArr(ii).Substring(sFileArr(ii).Length - 8, 2)
+                        sKind = sFileArr(ii).Substring(sFileArr(ii).Length - 8, 2)
                         .Cells(6).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-                        iKind = Array.IndexOf(clsDef.P_CsvKind, sTims)
+                        iKind = Array.IndexOf(clsDef.P_CsvKind, sKind)
                         If iKind >= 0 Then
                             .Cells(6).Value = clsLanguage.P_CsvKindName(iKind)
                         Else
@@ -725,7 +725,7 @@ JUMP_EXIT:
     End Function
 
     ' データファイル削除
-    Private Function DeleteCsvFileData(ByVal sUnkouwPath As String, ByVal sDir As String, ByVal sName As String, ByRef sErrMsg As String) As Boolean
+    Private Function DeleteCsvFileData(ByVal sRootPath As String, ByVal sDir As String, ByVal sName As String, ByRef sErrMsg As String) As Boolean
         Dim clsFl As New clsFileIO
         Dim sFile As String
         Dim sFiles() As String = {}
@@ -735,12 +735,12 @@ JUMP_EXIT:
         DeleteCsvFileData = False
 
         ' データファイル
-        sFile = sUnkouwPath & "\" & sDir & "\" & sName
+        sFile = sRootPath & "\" & sDir & "\" & sName
         ' A missing file returns False without setting sErrMsg.
         If clsFl.pfCheckFile(sFile) Then
             If clsFl.pfDeleteFile(sFile) Then   ' データファイル削除
                 ' データファイルをすべて削除した時（データフォルダーのファイル数が０）、データフォルダーを削除
-                sCsvDir = sUnkouwPath & "\" & sDir
+                sCsvDir = sRootPath & "\" & sDir
                 ' Only names matching ????????.CSV are counted. When none remain, the date folder
                 ' itself is removed.
                 If clsFl.pfGetFiles(sCsvDir, "????????.CSV", sFiles) Then    ' CSVファイルの数を得る

@@ -17,7 +17,7 @@ Public Class frmInputCSV
 
     Private iInputResult As Integer
 
-    Private Sub frmIntutCVS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmInputCSV_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim objGrid As DataGridViewColumn
 
         'ラベル初期化
@@ -158,11 +158,11 @@ EndOfSub:
         Dim j As Integer
 
         Dim sDir() As String = {""}
-        Dim sFileTmp As String
-        Dim sHinban As String
+        Dim sDatePath As String
+        Dim sKind As String
         Dim sFile() As String = {""}
         Dim sFileAll() As String = {""}
-        Dim sC As Integer
+        Dim iCnt As Integer
 
         Dim nFileSu As Integer
 
@@ -196,16 +196,16 @@ EndOfSub:
             Array.Sort(sDir)
             Array.Reverse(sDir)
 
-            sC = 0
+            iCnt = 0
             For j = 0 To sDir.Length - 1
                 '日付毎のフォルダ
-                sFileTmp = txtInputPas.Text & sDir(j) & "\"
-                If objFIO.pfGetFiles(sFileTmp, "????????.CSV", sFileAll) = True Then
+                sDatePath = txtInputPas.Text & sDir(j) & "\"
+                If objFIO.pfGetFiles(sDatePath, "????????.CSV", sFileAll) = True Then
                     nFileSu = 0
                     For i = 0 To sFileAll.Length - 1
                         '※日付毎のフォルダの中にサブフォルダは含まない
                         '測定データファイル(????????.CSV）
-                        If sFileAll(i).Length = sFileTmp.Length + 12 Then
+                        If sFileAll(i).Length = sDatePath.Length + 12 Then
                             'ただし、"____________.CSV" 12桁のものは拡張子中の標準キーボードにない字面の漢字のファイル名はPCにインストールされているエンコードで出力されるため、無視する
                             ReDim Preserve sFile(nFileSu)
                             sFile(nFileSu) = sFileAll(i)
@@ -215,7 +215,7 @@ EndOfSub:
 
                     For i = 0 To nFileSu - 1
                         ' This leaves only the 12-character file name, for example "0930AB12.CSV".
-                        sFile(i) = sFile(i).Substring(sFileTmp.Length, 12)
+                        sFile(i) = sFile(i).Substring(sDatePath.Length, 12)
                     Next
 
                     For i = 0 To nFileSu - 1
@@ -224,9 +224,9 @@ EndOfSub:
                         With row
                             ' The counter is not reset per folder, so the No column runs across
                             ' all dates.
-                            sC += 1
+                            iCnt += 1
                             .Cells(0).Style.Alignment = DataGridViewContentAlignment.MiddleRight
-                            .Cells(0).Value = sC
+                            .Cells(0).Value = iCnt
                             .Cells(1).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                             .Cells(1).Value = False
                             .Cells(2).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -240,12 +240,12 @@ EndOfSub:
 
                             ' The first four characters are shown as the time. "0930AB12.CSV"
                             ' gives "09:30".
-                            .Cells(5).Value = CStr(sFile(i).Substring(0, 2) & ":" & sFile(i).Substring(2, 2))
+                            .Cells(5).Value = sFile(i).Substring(0, 2) & ":" & sFile(i).Substring(2, 2)
                             ' Length - 8 is 4 for a 12-character name, so this takes characters 5
                             ' and 6, the kind code ("AB" in the example).
-                            sHinban = sFile(i).Substring(sFile(i).Length - 8, 2)
+                            sKind = sFile(i).Substring(sFile(i).Length - 8, 2)
                             .Cells(6).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-                            nDataKbinx = Array.IndexOf(objDefine.P_CsvKind, sHinban)
+                            nDataKbinx = Array.IndexOf(objDefine.P_CsvKind, sKind)
 
                             ' A code not in P_CsvKind leaves the kind cell empty. The row can
                             ' still be imported.
@@ -265,7 +265,7 @@ EndOfSub:
 
             ' Setting FirstDisplayedScrollingRowIndex on an empty grid throws, so it is set only
             ' when rows were added.
-            If sC > 0 Then GridIchiran.FirstDisplayedScrollingRowIndex = 0
+            If iCnt > 0 Then GridIchiran.FirstDisplayedScrollingRowIndex = 0
             GridIchiran.Visible = True
 
         End If

@@ -114,7 +114,7 @@ Public Class frmOutPutCsv
         ' Only language types 0 and 1 show a dialog. Any other value leaves the result as Cancel,
         ' so the current customer is kept.
         Select Case clsLanguage.LanguageType
-            Case 0
+            Case clsLanguage.LanguageKind.Japanese
                 'ダイアログの表示位置設定
                 w_Kokyaku.pbTop = Me.Top + 150
                 ' The dialog is placed relative to this form. For example, form Top 100 and Left
@@ -127,7 +127,7 @@ Public Class frmOutPutCsv
                 w_KokyakuName = w_Kokyaku.sKokyakuName
                 w_KokyakuCode = w_Kokyaku.sKokyakuCode
 
-            Case 1
+            Case clsLanguage.LanguageKind.English_US
                 'ダイアログの表示位置設定
                 w_KokyakuEN.pbTop = Me.Top + 150
                 w_KokyakuEN.pbLeft = Me.Left + 25
@@ -186,7 +186,7 @@ Public Class frmOutPutCsv
 
         Dim w_strArrFolders() As String = {""}
         Dim w_strArrFiles() As String = {""}
-        Dim w_strKokaku As String
+        Dim w_strKokyaku As String
         Dim w_index As Integer
 
         MsgOut(lblMsg, "INFO", "")
@@ -205,16 +205,16 @@ Public Class frmOutPutCsv
             GoTo Finally_Proc
         End If
         '取得対象顧客
-        w_strKokaku = Me.txtKNo.Text
+        w_strKokyaku = Me.txtKNo.Text
 
-        '2.処理
-        If w_DataAccess.GetKeisokuKanri(w_strKokaku, _
+        '処理
+        If w_DataAccess.GetKeisokuKanri(w_strKokyaku, _
                                         w_strArrFolders, _
                                         w_strArrFiles, _
                                         frmMain.sArrSokutei) = False Then
 
             ' The customer code is appended so the message shows which lookup failed.
-            MsgOut(lblMsg, "ERR", clsLanguage.LanguageItemList(62) & w_strKokaku)
+            MsgOut(lblMsg, "ERR", clsLanguage.LanguageItemList(62) & w_strKokyaku)
             GoTo Finally_Proc
         End If
 
@@ -225,21 +225,21 @@ Public Class frmOutPutCsv
             GoTo Finally_Proc
         End If
 
-        '  2.6 コントロールへのセット
-        '  2.6.1 GridIchiran
+        '  コントロールへのセット
+        '  GridIchiran
         w_KeisokuIdx = 0
 
         ' Folder and file arrays are read in parallel by the same index, so the file array must be
         ' at least as long as the folder array.
         For i = 0 To w_strArrFolders.Length - 1
 
-            '2.6.1.1 行オブジェクトを作る
+            '行オブジェクトを作る
             w_objRow = New DataGridViewRow()
 
-            '2.6.1.2 行オブジェクトにセル・アイテムを作る
+            '行オブジェクトにセル・アイテムを作る
             w_objRow.CreateCells(GridIchiran)
 
-            '2.6.1.3 各セルへの設定
+            '各セルへの設定
             With w_objRow
                 ' Row numbers shown to the user start at 1.
                 w_KeisokuIdx = w_KeisokuIdx + 1
@@ -285,7 +285,7 @@ Public Class frmOutPutCsv
 
             End With
 
-            '2.6.1.4 コレクションオブジェクトへのAdd
+            'コレクションオブジェクトへのAdd
             GridIchiran.Rows.Add(w_objRow)
 
         Next i

@@ -136,7 +136,7 @@ Public Class frmWariate
         ' LanguageType 0 uses dlgKokyaku and 1 uses dlgKokyakuEN. Any other value leaves DlgResult
         ' as Cancel.
         Select Case clsLanguage.LanguageType
-            Case 0
+            Case clsLanguage.LanguageKind.Japanese
                 ' The dialog is placed relative to this form's position.
                 objForm.pbTop = Me.Top + 210
                 objForm.pbLeft = Me.Left + 25
@@ -144,7 +144,7 @@ Public Class frmWariate
                 DlgResult = objForm.DialogResult
                 sTmpName = objForm.sKokyakuName
                 sTmpCode = objForm.sKokyakuCode
-            Case 1
+            Case clsLanguage.LanguageKind.English_US
                 objFormEN.pbTop = Me.Top + 210
                 objFormEN.pbLeft = Me.Left + 25
                 objFormEN.ShowDialog()
@@ -205,17 +205,17 @@ Public Class frmWariate
         Dim objDefine As New clsDefine
         Dim iKaisu As Integer
         Dim iFileCnt As Integer
-        Dim iDirKaisu As Integer
+        Dim iFileIdx As Integer
         Dim iIdx As Integer
         Dim objGridRow As DataGridViewRow
         Dim sFolder() As String = {""}
         Dim sFileName() As String = {""}
         Dim sDir As String
-        Dim sName As String
+        Dim sDatePath As String
         Dim sKind As String
         Dim iFileKaisu As Integer
         Dim sUnkouwNo() As String = {""}
-        Dim iFordirCount As Integer
+        Dim iDirIdx As Integer
 
         Dim RowCount As Integer
 
@@ -234,15 +234,15 @@ Public Class frmWariate
             Array.Sort(sFolder)
             Array.Reverse(sFolder)
             RowCount = 0
-            For iFordirCount = 0 To sFolder.Length - 1
-                sName = sDir & sFolder(iFordirCount) & "\"
-                If objFileIO.pfGetFiles(sName, "????????.CSV", sFileName) Then
+            For iDirIdx = 0 To sFolder.Length - 1
+                sDatePath = sDir & sFolder(iDirIdx) & "\"
+                If objFileIO.pfGetFiles(sDatePath, "????????.CSV", sFileName) Then
                     iFileKaisu = 0
                     For iFileCnt = 0 To sFileName.Length() - 1
                         ' In a Windows wildcard, "?" can also match zero characters, so the
                         ' pattern may return shorter names. Only names of exactly 8 characters
                         ' plus ".CSV" (12 in all) are kept.
-                        If sFileName(iFileCnt).Length() = sName.Length() + 12 Then
+                        If sFileName(iFileCnt).Length() = sDatePath.Length() + 12 Then
                             ' sUnkouwNo is reused across folders and never reset, so only entries
                             ' 0 to iFileKaisu - 1 belong to the current folder.
                             ReDim Preserve sUnkouwNo(iFileKaisu)
@@ -253,9 +253,9 @@ Public Class frmWariate
                     For iFileCnt = 0 To iFileKaisu - 1
                         ' Cuts the folder path off, leaving the bare 12-character file name. This
                         ' is what column 3 stores and what the assign actions read back.
-                        sUnkouwNo(iFileCnt) = sUnkouwNo(iFileCnt).Substring(sName.Length, 12)
+                        sUnkouwNo(iFileCnt) = sUnkouwNo(iFileCnt).Substring(sDatePath.Length, 12)
                     Next
-                    For iDirKaisu = 0 To iFileKaisu - 1
+                    For iFileIdx = 0 To iFileKaisu - 1
                         objGridRow = New DataGridViewRow()
                         objGridRow.CreateCells(GridIchiran)
                         With objGridRow
@@ -265,18 +265,18 @@ Public Class frmWariate
                             .Cells(1).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                             .Cells(1).Value = False
                             .Cells(2).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-                            .Cells(2).Value = sFolder(iFordirCount)
+                            .Cells(2).Value = sFolder(iDirIdx)
                             .Cells(3).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-                            .Cells(3).Value = sUnkouwNo(iDirKaisu)
+                            .Cells(3).Value = sUnkouwNo(iFileIdx)
                             .Cells(4).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
-                            .Cells(4).Value = clsLanguage.DirDateToDispString(sFolder(iFordirCount))
+                            .Cells(4).Value = clsLanguage.DirDateToDispString(sFolder(iDirIdx))
                             .Cells(5).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                             ' The name is split by position. For "AABBCCDD.CSV", the time shows as
                             ' "AA:BB", the kind code is "CC" and the serial is "DD".
-                            .Cells(5).Value = sUnkouwNo(iDirKaisu).Substring(0, 2) & ":" & sUnkouwNo(iDirKaisu).Substring(2, 2)
+                            .Cells(5).Value = sUnkouwNo(iFileIdx).Substring(0, 2) & ":" & sUnkouwNo(iFileIdx).Substring(2, 2)
                             ' Length - 8 on a 12-character name is offset 4, the two characters
                             ' just before the serial.
-                            sKind = sUnkouwNo(iDirKaisu).Substring(sUnkouwNo(iDirKaisu).Length - 8, 2)
+                            sKind = sUnkouwNo(iFileIdx).Substring(sUnkouwNo(iFileIdx).Length - 8, 2)
                             .Cells(6).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                             iIdx = Array.IndexOf(objDefine.P_CsvKind, sKind)
                             ' A kind code not found in P_CsvKind leaves the cell empty instead of
@@ -287,7 +287,7 @@ Public Class frmWariate
                                 .Cells(6).Value = ""
                             End If
                             .Cells(7).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
-                            .Cells(7).Value = sUnkouwNo(iDirKaisu).Substring(6, 2)
+                            .Cells(7).Value = sUnkouwNo(iFileIdx).Substring(6, 2)
                         End With
                         GridIchiran.Rows.Add(objGridRow)
                     Next
