@@ -387,7 +387,7 @@ Partial Public Class frmGraph
         Dim xColumn As DataGridViewColumn
         Dim idx As Integer
         Dim row As DataGridViewRow
-        Dim iRow As Integer
+        Dim iCol As Integer
         '23/06/03
         With GridIchiran
             For Each xColumn In .Columns
@@ -432,9 +432,9 @@ Partial Public Class frmGraph
         For idx = 0 To 1
             row = New DataGridViewRow
             row.CreateCells(GridSyousai)
-            For iRow = 0 To GridSyousai.ColumnCount - 1
-                row.Cells(iRow).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-                row.Cells(iRow).Value = ""
+            For iCol = 0 To GridSyousai.ColumnCount - 1
+                row.Cells(iCol).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+                row.Cells(iCol).Value = ""
             Next
             GridSyousai.Rows.Add(row)
         Next
@@ -506,19 +506,19 @@ Partial Public Class frmGraph
 
             If arrKeisoku.Length = 0 Then
                 MsgOut(lblMsg, "INFO", CStr(LanguageItemList(333)))    '該当するデータがありません。
-                GoTo L0
+                GoTo DispKihonIchiran_exit
             Else
                 ' A result whose first entry has no code counts as no match. This also covers the
                 ' one-element array declared above if it comes back unfilled.
                 If arrKeisoku(0).sCode Is Nothing Then
                     MsgOut(lblMsg, "INFO", CStr(LanguageItemList(333)))    '該当するデータがありません。
-                    GoTo L0
+                    GoTo DispKihonIchiran_exit
                 End If
             End If
         Else
             ' On a date search the customer code is empty, so the message shows no code.
             MsgOut(lblMsg, "ERR", CStr(LanguageItemList(334) & sKokyakuCode))    '計測器一覧の取得に失敗しました。
-            GoTo L0
+            GoTo DispKihonIchiran_exit
         End If
 
         'Gridデータ取得
@@ -575,7 +575,7 @@ Partial Public Class frmGraph
         'Gridへ結果セット
         GridKihon.Visible = True             'add0406
 ' Every exit, including the GoTo jumps, passes here so the wait cursor is always restored.
-L0:
+DispKihonIchiran_exit:
         cls = Nothing
         'カーソルを戻す（デフォルトに）
         Me.Cursor = Cursors.Default

@@ -16,9 +16,9 @@ Partial Public Class frmGraph
         Dim dbAccess As New clsDataAccess
         Dim Defs As New clsDefine
         Dim DataRow As System.Windows.Forms.DataGridViewRow
-        Dim nTani As Integer = 0
+        Dim nSyubetu As Integer = 0
         Dim nCnt As Integer = 0
-        Dim sColumn As String = ""
+        Dim sSyubetu As String = ""
         Dim tKeisoku(0) As clsDefine.KEISOKU    '計測
         Dim sKokyakuCode As String = ""
         Dim i As Integer
@@ -73,12 +73,12 @@ Partial Public Class frmGraph
                 ' becomes "14:30". Substring throws if the name is shorter than four characters.
                 .Cells(2).Value = clsLanguage.DirDateToDispString(tKeisoku(i).sKeisokubi) & " " & tKeisoku(i).sFileName.Substring(0, 2) & ":" & tKeisoku(i).sFileName.Substring(2, 2)
                 '種別
-                sColumn = tKeisoku(i).sSyubetu
+                sSyubetu = tKeisoku(i).sSyubetu
                 ' P_CsvKind and P_CsvKindName are parallel arrays. An unknown kind gives -1 and
                 ' leaves the cell blank.
-                nTani = Array.IndexOf(Defs.P_CsvKind, sColumn)
-                If nTani >= 0 Then
-                    .Cells(3).Value = clsLanguage.P_CsvKindName(nTani)
+                nSyubetu = Array.IndexOf(Defs.P_CsvKind, sSyubetu)
+                If nSyubetu >= 0 Then
+                    .Cells(3).Value = clsLanguage.P_CsvKindName(nSyubetu)
                 Else
                     .Cells(3).Value = ""
                 End If
@@ -196,7 +196,7 @@ DispHikakuIchiran_exit:
             If tSelectKihon.sSyubetu = "VA" Or tSelectKihon.sSyubetu = "VV" Or tSelectKihon.sSyubetu = "AA" Then
                 pMAXDAY = 0
                 pCURDAY = 0
-                If BunkauKihonData(csvKihon, pcsvKihonDay) = True Then
+                If BunkatuKihonData(csvKihon, pcsvKihonDay) = True Then
                     copyKihonData(pcsvKihonDay(pCURDAY), csvKihon)
                     RenzokuDispControl(True)
                 Else
@@ -295,10 +295,10 @@ DispHikakuIchiran_exit:
 
         Dim dbAccess As New clsDataAccess
         Dim nLine As Integer = 0
-        Dim nTani As Integer = 0
+        Dim nSyubetu As Integer = 0
         Dim nCol As Integer
         Dim nRowCnt As Integer
-        Dim sColumn As String = ""
+        Dim sSyubetu As String = ""
         Dim sPanelMakerName As String = ""
 
         Select Case sMode
@@ -324,10 +324,10 @@ DispHikakuIchiran_exit:
         GridSyousai(1, nLine).Value = clsLanguage.DirDateToDispString(SelData.sKeisokubi) & " " & SelData.sFileName.Substring(0, 2) & ":" & SelData.sFileName.Substring(2, 2)
 
         '種別
-        sColumn = SelData.sSyubetu
-        nTani = Array.IndexOf(clsDef.P_CsvKind, sColumn)
-        If nTani >= 0 Then
-            GridSyousai(2, nLine).Value = clsLanguage.P_CsvKindName(nTani)
+        sSyubetu = SelData.sSyubetu
+        nSyubetu = Array.IndexOf(clsDef.P_CsvKind, sSyubetu)
+        If nSyubetu >= 0 Then
+            GridSyousai(2, nLine).Value = clsLanguage.P_CsvKindName(nSyubetu)
         Else
             GridSyousai(2, nLine).Value = ""
         End If

@@ -356,9 +356,9 @@ END_PROC:
     ''' <param name="pDataDay">生成された日付単位計測データ配列</param>
     ''' <returns>計測期間が2日以上か、1日かを示す論理値が返る。</returns>
     ''' <remarks></remarks>
-    Private Function BunkauKihonData(ByVal pData As clsDefine.CsvData, ByRef pDataDay() As clsDefine.CsvData) As Boolean
+    Private Function BunkatuKihonData(ByVal pData As clsDefine.CsvData, ByRef pDataDay() As clsDefine.CsvData) As Boolean
         Dim ii As Integer
-        BunkauKihonData = False
+        BunkatuKihonData = False
 
         Me.pMAXDAY = -1
 
@@ -417,7 +417,7 @@ END_PROC:
         Next
         '２日分以上ある場合、連続データ有り、期間制御ボタンを表示する
         If Me.pMAXDAY > 0 Then
-            BunkauKihonData = True
+            BunkatuKihonData = True
         End If
 
     End Function
