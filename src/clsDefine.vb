@@ -27,7 +27,7 @@ Public Class clsDefine
     ' インストール先フォルダ
     Public Const P_CSV_DIR As String = "LIST\" '「指定初期表示フォルダ\」
     Public Const P_CSV_SAVE_DIR As String = "CSV\" '「指定初期表示フォルダ\LIST\」
-    Public Const P_CSV_UNKNOW_DIR As String = "UNKNOWN"
+    Public Const P_CSV_UNKNOWN_DIR As String = "UNKNOWN"
     Public Const P_LOG_DIR As String = "LOG\" '「指定初期表示フォルダ\」
 
     ''' <summary>
@@ -91,7 +91,7 @@ Public Class clsDefine
     '■ DBMS判定
     Public Const P_DBMS_TYPE_ACCESS As Integer = 0
     ''' <summary>
-    ''' clsDbAccess compares both values as strings, so DBMSTyep holds "0" or "1".
+    ''' clsDbAccess compares both values as strings, so DBMSType holds "0" or "1".
     ''' </summary>
     Public Const P_DBMS_TYPE_MSSQL As Integer = 1
 
@@ -174,7 +174,7 @@ Public Class clsDefine
         Dim iIV As Integer                  ' ＩＶ
         Dim iPV As Integer                  ' ＰＶ
         Dim iKihon As Integer               ' 基本
-        Dim iKiso As Integer                ' 甲状
+        Dim iKiso As Integer                ' 基準特性
     End Structure
 
 

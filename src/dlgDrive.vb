@@ -1,4 +1,3 @@
-Imports NonHCopyNet.clsDialog
 Imports NonHCopyNet
 
 Public Class dlgDrive

@@ -1,6 +1,3 @@
-Imports NCEngineDllW
-Imports NCEngineDllW.NCDEFINE
-Imports NCEngineDllW.NCENUM
 Imports System.Math
 Partial Public Class frmGraph
     Inherits System.Windows.Forms.Form
