@@ -11,7 +11,7 @@ Public Class clsDbAccess
     ''' This value is compared as text with CStr of the P_DBMS_TYPE constants, so it must hold "0"
     ''' or "1".
     ''' </summary>
-    Public DBMSTyep As String           ' DBMS種別（0:Access、1:SQL Server）
+    Public DBMSType As String           ' DBMS種別（0:Access、1:SQL Server）
     Public DbConnectionStr As String    ' 接続文字列
     Public LastErrInf As String         ' 最終エラー情報
     Public ErrMsg As String = ""        ' エラーメッセージ
@@ -33,7 +33,7 @@ Public Class clsDbAccess
         Dim bResult As Boolean = False
 
         Try
-            Select Case DBMSTyep
+            Select Case DBMSType
                 Case CStr(clsDefine.P_DBMS_TYPE_ACCESS)
                     poOleDa = Nothing
                     poOleDa = New OleDbDataAdapter(asSQL, DbConnectionStr)
@@ -201,7 +201,7 @@ Public Class clsDbAccess
     Public Function ErrLog(ByVal sConStr As String, ByVal sID As String, ByVal sErr As String) As Object
 
         ' Later calls on this object keep using the log connection set here.
-        DBMSTyep = CStr(clsDefine.P_DBMS_TYPE_MSSQL)
+        DBMSType = CStr(clsDefine.P_DBMS_TYPE_MSSQL)
         DbConnectionStr = sConStr
 
         Dim sSql As String = "INSERT INTO ErrLog VALUES( "

@@ -16,15 +16,15 @@ Public Class clsFileIO
     ''' </summary>
     ''' <param name="sFromDir">移動元ディレクトリパス</param>
     ''' <param name="sToDir">移動先ディレクトリパス</param>
-    Public Function fpMoveDir(ByVal sFromDir As String, ByVal sToDir As String) As Boolean
+    Public Function pfMoveDir(ByVal sFromDir As String, ByVal sToDir As String) As Boolean
 
         ' Every method in this class catches its own errors, shows the message in a message
         ' box and returns False. None of them rethrows.
-        fpMoveDir = False
+        pfMoveDir = False
         Try
             ' Directory.Move fails if the destination exists or is on another volume.
             System.IO.Directory.Move(sFromDir, sToDir)
-            fpMoveDir = True
+            pfMoveDir = True
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

@@ -77,7 +77,7 @@ Public Class dlgKokyaku
     '*  タブコントロールクリック時
     '^※選択されたタブのリストボックスへ顧客情報をデータバインディング
     '****************************************************
-    Private Sub TabList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabList.SelectedIndexChanged
+    Private Sub TabList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabList.SelectedIndexChanged
         Dim tc As TabControl = CType(sender, TabControl)    'タブコントロール
         ' This placeholder is only filled if SelectedIndex falls outside 0–11.
         Dim objLst As New ListBox   'リストボックス

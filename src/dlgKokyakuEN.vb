@@ -38,7 +38,7 @@ Public Class dlgKokyakuEN
         Me.Close()
     End Sub
 
-    Private Sub dlgKokyaku_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgKokyakuEN_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '表示位置の設定（受けとったTop値とLeft値を設定する）
         Dim cls As New clsDataAccess
 
@@ -57,7 +57,7 @@ Public Class dlgKokyakuEN
         End If
     End Sub
 
-    Private Sub TabList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabList.SelectedIndexChanged
+    Private Sub TabList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabList.SelectedIndexChanged
         Dim cls As clsDataAccess
         Dim iIx As Integer
         Dim objList As New ListBox

@@ -26,7 +26,7 @@ Public Class frmDataHosyu
 
         ' ラヂオボタン
         Me.rdoKokyaku.Text = CStr(clsLanguage.LanguageItemList(353))
-        Me.rdoUnkouwn.Text = CStr(clsLanguage.LanguageItemList(354))
+        Me.rdoUnknown.Text = CStr(clsLanguage.LanguageItemList(354))
 
         ' データ削除
         Me.Label4.Text = CStr(clsLanguage.LanguageItemList(355))
@@ -97,7 +97,7 @@ Public Class frmDataHosyu
         ' The designer leaves both options unchecked, so this raises rdoKokyaku_CheckedChanged,
         ' which enables the pickers and shows the guidance message.
         Me.rdoKokyaku.Checked = True
-        Me.rdoUnkouwn.Checked = False
+        Me.rdoUnknown.Checked = False
         Me.chkDBOnly.Checked = False
     End Sub
 #End Region
@@ -965,7 +965,7 @@ JUMP_EXIT:
                 End If
                 ' A failed move jumps to JUMP_EXIT_ALT, which tries to move all three saved
                 ' folders back from BACKUP into place.
-                If Not clsFl.fpMoveDir(sCurPth & "CSV\", sCurPth & "BACKUP\" & BackupDefault & "_CSV\") Then
+                If Not clsFl.pfMoveDir(sCurPth & "CSV\", sCurPth & "BACKUP\" & BackupDefault & "_CSV\") Then
                     Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(437)))    ' CSVフォルダーバックアップエラー
                     GoTo JUMP_EXIT_ALT
                 End If
@@ -978,7 +978,7 @@ JUMP_EXIT:
                         GoTo JUMP_EXIT
                     End If
                 End If
-                If Not clsFl.fpMoveDir(sCurPth & "UNKNOWN", sCurPth & "BACKUP\" & BackupDefault & "_UNKNOWN") Then
+                If Not clsFl.pfMoveDir(sCurPth & "UNKNOWN", sCurPth & "BACKUP\" & BackupDefault & "_UNKNOWN") Then
                     Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(439)))   ' 未登録データフォルダーバックアップエラー
                     GoTo JUMP_EXIT_ALT
                 End If
@@ -991,7 +991,7 @@ JUMP_EXIT:
                         GoTo JUMP_EXIT
                     End If
                 End If
-                If Not clsFl.fpMoveDir(sCurPth & "DATA\", sCurPth & "BACKUP\" & BackupDefault & "_DATA\") Then
+                If Not clsFl.pfMoveDir(sCurPth & "DATA\", sCurPth & "BACKUP\" & BackupDefault & "_DATA\") Then
                     Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(441)))  ' DATAフォルダーバックアップエラー
                     GoTo JUMP_EXIT_ALT
                 End If
@@ -1069,15 +1069,15 @@ JUMP_EXIT_COPY:
 ' MsgOut replaces the label text, so only the last error stays visible.
 JUMP_EXIT_ALT:
             ' バックアップしたフォルダーを元に戻す
-            If Not clsFl.fpMoveDir(sCurPth & "BACKUP\" & BackupDefault & "_CSV\", sCurPth & "CSV\") Then
+            If Not clsFl.pfMoveDir(sCurPth & "BACKUP\" & BackupDefault & "_CSV\", sCurPth & "CSV\") Then
                 Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(437)))
             End If
 
-            If Not clsFl.fpMoveDir(sCurPth & "BACKUP\" & BackupDefault & "_UNKNOWN", sCurPth & "UNKNOWN") Then
+            If Not clsFl.pfMoveDir(sCurPth & "BACKUP\" & BackupDefault & "_UNKNOWN", sCurPth & "UNKNOWN") Then
                 Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(439)))
             End If
 
-            If Not clsFl.fpMoveDir(sCurPth & "BACKUP\" & BackupDefault & "_DATA\", sCurPth & "DATA\") Then
+            If Not clsFl.pfMoveDir(sCurPth & "BACKUP\" & BackupDefault & "_DATA\", sCurPth & "DATA\") Then
                 Call MsgOut(lblRestoreMsg, "ERR", CStr(clsLanguage.LanguageItemList(441)))
             End If
         End If

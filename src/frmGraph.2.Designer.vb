@@ -58,7 +58,7 @@ Partial Class frmGraph
     Friend WithEvents chkST2_TK As System.Windows.Forms.CheckBox
     Friend WithEvents chkST1_TK As System.Windows.Forms.CheckBox
     Friend WithEvents lblSaidaiHirituTani As System.Windows.Forms.Label
-    Friend WithEvents lblSaidaihorituMidasi As System.Windows.Forms.Label
+    Friend WithEvents lblSaidaiHirituMidasi As System.Windows.Forms.Label
     Friend WithEvents btnGraphDisp As System.Windows.Forms.Button
     Friend WithEvents GridHikaku As System.Windows.Forms.DataGridView
     Friend WithEvents lblHanreiDenryoku As System.Windows.Forms.Label

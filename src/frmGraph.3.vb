@@ -51,7 +51,7 @@ Partial Public Class frmGraph
         chkPVTokusei.Text = CStr(LanguageItemList(273)) 'P-V特性
         chkKihonData.Text = CStr(LanguageItemList(274)) '基本データ
         chkKisoTokusei.Text = CStr(LanguageItemList(275))   '基定特性
-        lblSaidaihorituMidasi.Text = CStr(LanguageItemList(276))    '最大変換効率:
+        lblSaidaiHirituMidasi.Text = CStr(LanguageItemList(276))    '最大変換効率:
         lblSaidaiHirituTani.Text = CStr(LanguageItemList(277))  ' %
         grpKijunData.Text = CStr(LanguageItemList(278))     '規準データ
         Label50.Text = CStr(LanguageItemList(279))  '最大変換効率

@@ -459,7 +459,7 @@ END_PROC:
 
         Me.lblRenzokuDate.Visible = bAction
         Me.btnRenzokuBefore.Visible = bAction
-        Me.btnRenzikuNext.Visible = bAction
+        Me.btnRenzokuNext.Visible = bAction
 
     End Sub
 
@@ -471,7 +471,7 @@ END_PROC:
 
     End Sub
 
-    Private Sub btnRenzikuNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRenzikuNext.Click
+    Private Sub btnRenzokuNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRenzokuNext.Click
         If DayPageControl(1) Then
             Call btnGraphDisp_Click(sender, e)
         End If

@@ -127,7 +127,7 @@ Partial Class frmGraph
         Me.grpTokusei = New System.Windows.Forms.GroupBox
         Me.lblSaidaiHirituTani = New System.Windows.Forms.Label
         Me.lblSaidaiHiritu = New System.Windows.Forms.Label
-        Me.lblSaidaihorituMidasi = New System.Windows.Forms.Label
+        Me.lblSaidaiHirituMidasi = New System.Windows.Forms.Label
         Me.chkKisoTokusei = New System.Windows.Forms.CheckBox
         Me.chkKihonData = New System.Windows.Forms.CheckBox
         Me.chkPVTokusei = New System.Windows.Forms.CheckBox
@@ -189,7 +189,7 @@ Partial Class frmGraph
         Me.Label49 = New System.Windows.Forms.Label
         Me.Label50 = New System.Windows.Forms.Label
         Me.btnRenzokuBefore = New System.Windows.Forms.Button
-        Me.btnRenzikuNext = New System.Windows.Forms.Button
+        Me.btnRenzokuNext = New System.Windows.Forms.Button
         Me.lblRenzokuDate = New System.Windows.Forms.Label
         CType(Me.GridKihon, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridSyousai, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -1229,7 +1229,7 @@ Partial Class frmGraph
         '
         Me.grpTokusei.Controls.Add(Me.lblSaidaiHirituTani)
         Me.grpTokusei.Controls.Add(Me.lblSaidaiHiritu)
-        Me.grpTokusei.Controls.Add(Me.lblSaidaihorituMidasi)
+        Me.grpTokusei.Controls.Add(Me.lblSaidaiHirituMidasi)
         Me.grpTokusei.Controls.Add(Me.chkKisoTokusei)
         Me.grpTokusei.Controls.Add(Me.chkKihonData)
         Me.grpTokusei.Controls.Add(Me.chkPVTokusei)
@@ -1267,14 +1267,14 @@ Partial Class frmGraph
         Me.lblSaidaiHiritu.Text = "0.83"
         Me.lblSaidaiHiritu.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'lblSaidaihorituMidasi
+        'lblSaidaiHirituMidasi
         '
-        Me.lblSaidaihorituMidasi.AutoSize = True
-        Me.lblSaidaihorituMidasi.Location = New System.Drawing.Point(8, 85)
-        Me.lblSaidaihorituMidasi.Name = "lblSaidaihorituMidasi"
-        Me.lblSaidaihorituMidasi.Size = New System.Drawing.Size(89, 12)
-        Me.lblSaidaihorituMidasi.TabIndex = 0
-        Me.lblSaidaihorituMidasi.Text = "最大電力量比率"
+        Me.lblSaidaiHirituMidasi.AutoSize = True
+        Me.lblSaidaiHirituMidasi.Location = New System.Drawing.Point(8, 85)
+        Me.lblSaidaiHirituMidasi.Name = "lblSaidaiHirituMidasi"
+        Me.lblSaidaiHirituMidasi.Size = New System.Drawing.Size(89, 12)
+        Me.lblSaidaiHirituMidasi.TabIndex = 0
+        Me.lblSaidaiHirituMidasi.Text = "最大電力量比率"
         '
         'chkKisoTokusei
         '
@@ -1960,14 +1960,14 @@ Partial Class frmGraph
         Me.btnRenzokuBefore.TabIndex = 14
         Me.btnRenzokuBefore.UseVisualStyleBackColor = True
         '
-        'btnRenzikuNext
+        'btnRenzokuNext
         '
-        Me.btnRenzikuNext.Image = CType(resources.GetObject("btnRenzikuNext.Image"), System.Drawing.Image)
-        Me.btnRenzikuNext.Location = New System.Drawing.Point(941, 48)
-        Me.btnRenzikuNext.Name = "btnRenzikuNext"
-        Me.btnRenzikuNext.Size = New System.Drawing.Size(40, 20)
-        Me.btnRenzikuNext.TabIndex = 15
-        Me.btnRenzikuNext.UseVisualStyleBackColor = True
+        Me.btnRenzokuNext.Image = CType(resources.GetObject("btnRenzokuNext.Image"), System.Drawing.Image)
+        Me.btnRenzokuNext.Location = New System.Drawing.Point(941, 48)
+        Me.btnRenzokuNext.Name = "btnRenzokuNext"
+        Me.btnRenzokuNext.Size = New System.Drawing.Size(40, 20)
+        Me.btnRenzokuNext.TabIndex = 15
+        Me.btnRenzokuNext.UseVisualStyleBackColor = True
         '
         'lblRenzokuDate
         '
@@ -1991,7 +1991,7 @@ Partial Class frmGraph
         Me.Controls.Add(Me.grpKijunData)
         Me.Controls.Add(Me.grpTokusei)
         Me.Controls.Add(Me.lblRenzokuDate)
-        Me.Controls.Add(Me.btnRenzikuNext)
+        Me.Controls.Add(Me.btnRenzokuNext)
         Me.Controls.Add(Me.btnRenzokuBefore)
         Me.Controls.Add(Me.CChart)
         Me.Controls.Add(Me.lblHanreiKiso)

@@ -61,7 +61,7 @@ Partial Public Class frmGraph
     Friend WithEvents Label49 As System.Windows.Forms.Label
     Friend WithEvents Label50 As System.Windows.Forms.Label
     Friend WithEvents btnRenzokuBefore As System.Windows.Forms.Button
-    Friend WithEvents btnRenzikuNext As System.Windows.Forms.Button
+    Friend WithEvents btnRenzokuNext As System.Windows.Forms.Button
     Friend WithEvents lblRenzokuDate As System.Windows.Forms.Label
     Friend WithEvents Col1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Col2 As System.Windows.Forms.DataGridViewTextBoxColumn

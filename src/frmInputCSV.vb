@@ -300,7 +300,7 @@ EndOfSub:
         Dim i As Integer
         Dim sInPath As String
         Dim sOutPath As String
-        Dim sUnkouwPath As String
+        Dim sUnknownPath As String
         Dim sDirPath As String
         Dim sName As String
 
@@ -326,7 +326,7 @@ EndOfSub:
                 ' date, for example "..\CSV\<date>\".
                 sOutPath = Application.StartupPath & "\..\" & "CSV\" & GridIchiran(2, i).Value & "\" '測定データ保管場所
 
-                sUnkouwPath = Application.StartupPath & "\..\" & "UNKNOWN" & "\" & GridIchiran(2, i).Value & "\" '測定データ保管場所
+                sUnknownPath = Application.StartupPath & "\..\" & "UNKNOWN" & "\" & GridIchiran(2, i).Value & "\" '測定データ保管場所
 
                 sDirPath = GridIchiran(2, i).Value
                 sName = GridIchiran(3, i).Value  'ファイル名
@@ -338,7 +338,7 @@ EndOfSub:
                 End If
 
                 'コピーする  未測定分類コードで測定データ未登録の時
-                If SaveCsvDataUnkouw(sInPath, sUnkouwPath, sDirPath, sName) = False Then
+                If SaveCsvDataUnknown(sInPath, sUnknownPath, sDirPath, sName) = False Then
                     MsgOut(lblMsg, "ERR", CStr(clsLanguage.LanguageItemList(39) & sInPath & sName)) 'のコピーに失敗しました
                     GoTo EndOfSub
                 End If
@@ -430,24 +430,24 @@ EndOfPF:
 
     '   パラメータ名        型  入力/出力  内容
     '   sInPath             String   IN   sd卡中测定数据的路径
-    '   sUnkouwPath         String   IN   保存未测定数据的路径
+    '   sUnknownPath         String   IN   保存未测定数据的路径
     '   sDir                String   IN   测定数据的日期
     '   sName               String   IN   测定数据的文件名
     '   戻り値              bool     OUT  相当于成功或异常
 
     ' 機能  未測定分類コードのCSVファイルのコピー
-    Private Function SaveCsvDataUnkouw(ByVal sInPath As String, ByVal sUnkouwPath As String, ByVal sDir As String, ByVal sName As String) As Boolean
+    Private Function SaveCsvDataUnknown(ByVal sInPath As String, ByVal sUnknownPath As String, ByVal sDir As String, ByVal sName As String) As Boolean
         Dim objDA As New clsDataAccess()
         Dim objFIO As New clsFileIO()
-        SaveCsvDataUnkouw = False
+        SaveCsvDataUnknown = False
 
         Dim sInFile As String = sInPath & sName
-        Dim sOutFile As String = sUnkouwPath & sName
+        Dim sOutFile As String = sUnknownPath & sName
 
         ' Files already registered in the database are not copied to UNKNOWN. They still return
         ' True, so the loop goes on.
         If objDA.ChkTourokuSumi(sDir, sName, frmMain.sArrSokutei) = True Then
-            SaveCsvDataUnkouw = True
+            SaveCsvDataUnknown = True
             'データ処理
             iInputResult = iInputResult Or ENUM_DATA_COPY_TYPE.NoCopyDataKnow
             objDA = Nothing
@@ -456,11 +456,11 @@ EndOfPF:
 
         If objFIO.pfCheckFile(sOutFile) = False Then
             '測定データ保存フォルダにファイルがないとき
-            If objFIO.pfCheckDir(sUnkouwPath) = False Then
+            If objFIO.pfCheckDir(sUnknownPath) = False Then
                 'その時、未測定フォルダに日付フォルダいないならば、フォルダを作成しコピーする
-                If objFIO.pfMakeDir(sUnkouwPath) = True Then
+                If objFIO.pfMakeDir(sUnknownPath) = True Then
                     If objFIO.pfCopyFile(sInFile, sOutFile, False) = True Then
-                        SaveCsvDataUnkouw = True
+                        SaveCsvDataUnknown = True
                         'データ処理
                         iInputResult = iInputResult Or ENUM_DATA_COPY_TYPE.CopyData
                     Else
@@ -469,7 +469,7 @@ EndOfPF:
                 End If
             Else
                 If objFIO.pfCopyFile(sInFile, sOutFile, False) = True Then
-                    SaveCsvDataUnkouw = True
+                    SaveCsvDataUnknown = True
                     'データ処理
                     iInputResult = iInputResult Or ENUM_DATA_COPY_TYPE.CopyData
                 End If
@@ -477,7 +477,7 @@ EndOfPF:
         Else
             ' A file already present in UNKNOWN is not copied again. It is flagged as
             ' NoCopyDataUnknown.
-            SaveCsvDataUnkouw = True
+            SaveCsvDataUnknown = True
             'データ処理
             iInputResult = iInputResult Or ENUM_DATA_COPY_TYPE.NoCopyDataUnknown
         End If

@@ -4,7 +4,7 @@ Public Class frmWariate
         Dim GridCol As System.Windows.Forms.DataGridViewColumn
         With Me
             .Text = clsLanguage.LanguageItemList(74)
-            rdoWriate.Text = clsLanguage.LanguageItemList(85)
+            rdoWariate.Text = clsLanguage.LanguageItemList(85)
             rdoKaijyo.Text = clsLanguage.LanguageItemList(86)
             Label1.Text = clsLanguage.LanguageItemList(75)
             Label2.Text = clsLanguage.LanguageItemList(76)
@@ -25,7 +25,7 @@ Public Class frmWariate
             btnAction.Text = clsLanguage.LanguageItemList(91)
             btnClose.Text = clsLanguage.LanguageItemList(93)
             .FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-            rdoWriate.Checked = True
+            rdoWariate.Checked = True
             rdoKaijyo.Checked = False
             txtKNo.Enabled = False
             txtKNo.BackColor = Color.White
@@ -72,7 +72,7 @@ Public Class frmWariate
         Me.Dispose()
     End Sub
 
-    Private Sub rdoWriate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoWriate.CheckedChanged
+    Private Sub rdoWariate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoWariate.CheckedChanged
         ' Switching mode clears the grid, so rows listed in one mode can never be acted on in the
         ' other.
         btnAction.Text = clsLanguage.LanguageItemList(91)
@@ -87,7 +87,7 @@ Public Class frmWariate
     Private Sub btnDisp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisp.Click
         MsgOut(lblMsg, "INFO", "")
         Me.Cursor = Cursors.WaitCursor
-        If rdoWriate.Checked Then
+        If rdoWariate.Checked Then
             DispWariateIchiran()
         Else
             DispKaijyoIchiran()
@@ -105,7 +105,7 @@ Public Class frmWariate
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        If rdoWriate.Checked Then
+        If rdoWariate.Checked Then
             KokyakuWariate()
             ' The list is rebuilt after the action, so moved files drop out of view whether or not
             ' every row succeeded.
@@ -214,7 +214,7 @@ Public Class frmWariate
         Dim sDatePath As String
         Dim sKind As String
         Dim iFileKaisu As Integer
-        Dim sUnkouwNo() As String = {""}
+        Dim sUnknownFile() As String = {""}
         Dim iDirIdx As Integer
 
         Dim RowCount As Integer
@@ -243,17 +243,17 @@ Public Class frmWariate
                         ' pattern may return shorter names. Only names of exactly 8 characters
                         ' plus ".CSV" (12 in all) are kept.
                         If sFileName(iFileCnt).Length() = sDatePath.Length() + 12 Then
-                            ' sUnkouwNo is reused across folders and never reset, so only entries
+                            ' sUnknownFile is reused across folders and never reset, so only entries
                             ' 0 to iFileKaisu - 1 belong to the current folder.
-                            ReDim Preserve sUnkouwNo(iFileKaisu)
-                            sUnkouwNo(iFileKaisu) = sFileName(iFileCnt)
+                            ReDim Preserve sUnknownFile(iFileKaisu)
+                            sUnknownFile(iFileKaisu) = sFileName(iFileCnt)
                             iFileKaisu = iFileKaisu + 1
                         End If
                     Next
                     For iFileCnt = 0 To iFileKaisu - 1
                         ' Cuts the folder path off, leaving the bare 12-character file name. This
                         ' is what column 3 stores and what the assign actions read back.
-                        sUnkouwNo(iFileCnt) = sUnkouwNo(iFileCnt).Substring(sDatePath.Length, 12)
+                        sUnknownFile(iFileCnt) = sUnknownFile(iFileCnt).Substring(sDatePath.Length, 12)
                     Next
                     For iFileIdx = 0 To iFileKaisu - 1
                         objGridRow = New DataGridViewRow()
@@ -267,16 +267,16 @@ Public Class frmWariate
                             .Cells(2).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                             .Cells(2).Value = sFolder(iDirIdx)
                             .Cells(3).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-                            .Cells(3).Value = sUnkouwNo(iFileIdx)
+                            .Cells(3).Value = sUnknownFile(iFileIdx)
                             .Cells(4).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                             .Cells(4).Value = clsLanguage.DirDateToDispString(sFolder(iDirIdx))
                             .Cells(5).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                             ' The name is split by position. For "AABBCCDD.CSV", the time shows as
                             ' "AA:BB", the kind code is "CC" and the serial is "DD".
-                            .Cells(5).Value = sUnkouwNo(iFileIdx).Substring(0, 2) & ":" & sUnkouwNo(iFileIdx).Substring(2, 2)
+                            .Cells(5).Value = sUnknownFile(iFileIdx).Substring(0, 2) & ":" & sUnknownFile(iFileIdx).Substring(2, 2)
                             ' Length - 8 on a 12-character name is offset 4, the two characters
                             ' just before the serial.
-                            sKind = sUnkouwNo(iFileIdx).Substring(sUnkouwNo(iFileIdx).Length - 8, 2)
+                            sKind = sUnknownFile(iFileIdx).Substring(sUnknownFile(iFileIdx).Length - 8, 2)
                             .Cells(6).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                             iIdx = Array.IndexOf(objDefine.P_CsvKind, sKind)
                             ' A kind code not found in P_CsvKind leaves the cell empty instead of
@@ -287,7 +287,7 @@ Public Class frmWariate
                                 .Cells(6).Value = ""
                             End If
                             .Cells(7).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
-                            .Cells(7).Value = sUnkouwNo(iFileIdx).Substring(6, 2)
+                            .Cells(7).Value = sUnknownFile(iFileIdx).Substring(6, 2)
                         End With
                         GridIchiran.Rows.Add(objGridRow)
                     Next
@@ -446,7 +446,7 @@ Public Class frmWariate
                         GoTo ExitProc
                     End If
                     'UNKNOWNデータの削除
-                    If Not DeleteCsvDataUnkouw(sTmpPath2, sDir, sName, sTmp) Then
+                    If Not DeleteCsvDataUnknown(sTmpPath2, sDir, sName, sTmp) Then
                         MsgOut(lblMsg, "ERR", clsLanguage.LanguageItemList(108) & sTmpPath2 & "\" & sDir & "\" & sName)
                         GoTo ExitProc
                     End If
@@ -482,7 +482,7 @@ ExitProc:
         Dim StartDirPath As String = System.Windows.Forms.Application.StartupPath + "\..\CSV\"
         Dim CSVDir As String
         Dim CSVName As String
-        Dim UnkownDirPath As String = System.Windows.Forms.Application.StartupPath + "\..\UNKNOWN"
+        Dim UnknownDirPath As String = System.Windows.Forms.Application.StartupPath + "\..\UNKNOWN"
 
         ' 選択数　確認
         RecCnt = 0
@@ -493,8 +493,8 @@ ExitProc:
                 CSVDir = GridIchiran.Item(2, i).Value
                 CSVName = GridIchiran.Item(3, i).Value
 
-                If Not CopyCsvToUnkouw(StartDirPath, UnkownDirPath, CSVDir, CSVName, sMsg) Then
-                    MsgOut(lblMsg, "ERR", clsLanguage.LanguageItemList(110) & sMsg & " >" & UnkownDirPath & "\" & CSVDir & "\" & CSVName)
+                If Not CopyCsvToUnknown(StartDirPath, UnknownDirPath, CSVDir, CSVName, sMsg) Then
+                    MsgOut(lblMsg, "ERR", clsLanguage.LanguageItemList(110) & sMsg & " >" & UnknownDirPath & "\" & CSVDir & "\" & CSVName)
                     GoTo ExitProc
                 End If
 
@@ -516,22 +516,22 @@ ExitProc:
     ''' <summary>
     ''' UNKNOWNフォルダからCSVフォルダへコピー
     ''' </summary>
-    Private Function CopyCsvData(ByVal sUnkouwPath As String, ByVal sCSVPath As String, _
+    Private Function CopyCsvData(ByVal sUnknownPath As String, ByVal sCSVPath As String, _
                                  ByVal sDir As String, ByVal sName As String, _
                                  ByRef sErrMsg As String) As Boolean
         Dim objFileIO As New clsFileIO
         Dim bRet As Boolean
         Dim sFileName() As String = {}
-        Dim sTmpUnkouwPath As String
+        Dim sTmpUnknownPath As String
         Dim sTmpCsvPath As String
         Dim sFrom As String
         Dim sTo As String
 
         bRet = False
 
-        sTmpUnkouwPath = sUnkouwPath & "\" & sDir
+        sTmpUnknownPath = sUnknownPath & "\" & sDir
         sTmpCsvPath = sCSVPath & "\" & sDir
-        sFrom = sTmpUnkouwPath & "\" & sName
+        sFrom = sTmpUnknownPath & "\" & sName
         sTo = sTmpCsvPath & "\" & sName
 
         ' A missing source file returns False and leaves sErrMsg unchanged.
@@ -555,9 +555,9 @@ ExitProc:
     End Function
 
     ''' <summary>
-    ''' CSVフォルダのデータ削除(UNKOUWフォルダ)
+    ''' CSVフォルダのデータ削除(UNKNOWNフォルダ)
     ''' </summary>
-    Private Function DeleteCsvDataUnkouw(ByVal sUnkouwPath As String, ByVal sDir As String, ByVal sName As String, _
+    Private Function DeleteCsvDataUnknown(ByVal sUnknownPath As String, ByVal sDir As String, ByVal sName As String, _
                                          ByRef sErrMsg As String) As Boolean
         Dim objFileIO As New clsFileIO
         Dim bRet As Boolean
@@ -566,13 +566,13 @@ ExitProc:
 
         bRet = False
 
-        sTmpPath = sUnkouwPath & "\" + sDir + "\" + sName
+        sTmpPath = sUnknownPath & "\" + sDir + "\" + sName
         ' A missing file returns False without setting sErrMsg.
         If objFileIO.pfCheckFile(sTmpPath) Then
             If objFileIO.pfDeleteFile(sTmpPath) Then
                 ' 空のフォルダは削除
                 ' ファイルが一つもなければ、フォルダを削除する
-                sTmpPath = sUnkouwPath & "\" + sDir
+                sTmpPath = sUnknownPath & "\" + sDir
                 If Not objFileIO.pfGetFiles(sTmpPath, "????????.CSV", sFileName) Then
                     sErrMsg = clsLanguage.LanguageItemList(116) & sTmpPath
                     Exit Function
@@ -589,13 +589,13 @@ ExitProc:
             End If
         End If
 
-        DeleteCsvDataUnkouw = bRet
+        DeleteCsvDataUnknown = bRet
     End Function
 
     ''' <summary>
-    ''' CSVからUNKOUWへコピー
+    ''' CSVからUNKNOWNへコピー
     ''' </summary>
-    Private Function CopyCsvToUnkouw(ByVal sCsvPath As String, ByVal sUnkouwPath As String, _
+    Private Function CopyCsvToUnknown(ByVal sCsvPath As String, ByVal sUnknownPath As String, _
                                      ByVal sDate As String, ByVal sFileName As String, _
                                      ByRef sErrMsg As String) As Boolean
         Dim objDataAccess As New clsDataAccess
@@ -607,19 +607,19 @@ ExitProc:
 
         bRet = False
 
-        ' sCsvPath must end with a separator, because sDate is appended directly. sUnkouwPath must
+        ' sCsvPath must end with a separator, because sDate is appended directly. sUnknownPath must
         ' not, because a separator is added here.
         sFrom = sCsvPath & sDate & "\" & sFileName
-        sTo = sUnkouwPath & "\" & sDate & "\" & sFileName
+        sTo = sUnknownPath & "\" & sDate & "\" & sFileName
 
         ' The file in the CSV folder is only copied; this function never deletes it.
         If objFileIO.pfCheckFile(sFrom) Then
 
-            Dim sMakeDir As String = sUnkouwPath & "\" & sDate
+            Dim sMakeDir As String = sUnknownPath & "\" & sDate
 
             If Not objFileIO.pfCheckDir(sMakeDir) Then    '宛先のフォルダが有るかどうか
                 If Not objFileIO.pfMakeDir(sMakeDir) Then '無ければ作成
-                    sErrMsg = clsLanguage.LanguageItemList(119) & sUnkouwPath & "\" & sDate
+                    sErrMsg = clsLanguage.LanguageItemList(119) & sUnknownPath & "\" & sDate
                     Exit Function
                 End If
                 If Not objFileIO.pfCopyFile(sFrom, sTo, True) Then
@@ -647,7 +647,7 @@ ExitProc:
         End If
 
         objDataAccess = Nothing
-        CopyCsvToUnkouw = bRet
+        CopyCsvToUnknown = bRet
     End Function
 
     Private Sub MsgOut(ByVal objMsg As Label, ByVal sMode As String, ByVal sMsg As String)

@@ -144,13 +144,13 @@ Public Class GraphTests
         WriteMeasurements()
         Using g = OpenGraphScreen()
             DoubleClickFile(g.GridKihon, "2300VA02.CSV")
-            Assert.True(g.lblRenzokuDate.Visible And g.btnRenzikuNext.Visible)
+            Assert.True(g.lblRenzokuDate.Visible And g.btnRenzokuNext.Visible)
             Assert.Equal(clsLanguage.DateToDispString(#5/13/2024#), g.lblRenzokuDate.Text)
             Assert.Equal({300.0, 310}, Series(g, 0)(0).dY)
-            g.btnRenzikuNext.PerformClick()
+            g.btnRenzokuNext.PerformClick()
             Assert.Equal(clsLanguage.DateToDispString(#5/14/2024#), g.lblRenzokuDate.Text)
             Assert.Equal({320.0}, Series(g, 0)(0).dY)
-            g.btnRenzikuNext.PerformClick()
+            g.btnRenzokuNext.PerformClick()
             Assert.Equal(Lines()(348), g.lblMsg.Text)
         End Using
     End Sub
