@@ -15,12 +15,12 @@ Public Class clsCompare_KEISOKU_DATA_Keisokubi_ASC
     Implements IComparer
 
 #Region "計測データのコード　昇順"
-    Public Function Compare(ByVal right As Object, ByVal left As Object) As Integer Implements System.Collections.IComparer.Compare
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
 
-        ' The first argument is x1 despite its parameter name. A positive result places it
+        ' The first argument is x1. A positive result places it
         ' after the second.
-        Dim x1 As clsDefine.KEISOKU_DATA = right
-        Dim x2 As clsDefine.KEISOKU_DATA = left
+        Dim x1 As clsDefine.KEISOKU_DATA = x
+        Dim x2 As clsDefine.KEISOKU_DATA = y
 
         '計測日
         If x1.sKeisokubi - x2.sKeisokubi > 0 Then Return 1
@@ -42,12 +42,12 @@ Public Class clsCompare_KEISOKU_DATA_Keisokubi_DESC
     Implements IComparer
 
 #Region "計測データのコード　降順"
-    Public Function Compare(ByVal right As Object, ByVal left As Object) As Integer Implements System.Collections.IComparer.Compare
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
         ' The arguments are read in reverse of the ascending class, so every result is negated
         ' and records run from the latest measurement day down. The tie rules are otherwise
         ' the same.
-        Dim x1 As clsDefine.KEISOKU_DATA = left
-        Dim x2 As clsDefine.KEISOKU_DATA = right
+        Dim x1 As clsDefine.KEISOKU_DATA = y
+        Dim x2 As clsDefine.KEISOKU_DATA = x
 
         '計測日
         If x1.sKeisokubi - x2.sKeisokubi > 0 Then Return 1
@@ -67,10 +67,10 @@ Public Class clsCompare_KEISOKU_KanaName_ASC
     Implements IComparer
 
 #Region "フリガナ名　昇順"
-    Public Function Compare(ByVal right As Object, ByVal left As Object) As Integer Implements System.Collections.IComparer.Compare
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
 
-        Dim x1 As clsDefine.KEISOKU = right
-        Dim x2 As clsDefine.KEISOKU = left
+        Dim x1 As clsDefine.KEISOKU = x
+        Dim x2 As clsDefine.KEISOKU = y
 
         'フリガナ
         If x1.sKanaName.CompareTo(x2.sKanaName) > 0 Then Return 1
@@ -92,10 +92,10 @@ Public Class clsCompare_KEISOKU_Name_ASC
     Implements IComparer
 
 #Region "名称　昇順"
-    Public Function Compare(ByVal right As Object, ByVal left As Object) As Integer Implements System.Collections.IComparer.Compare
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
 
-        Dim x1 As clsDefine.KEISOKU = right
-        Dim x2 As clsDefine.KEISOKU = left
+        Dim x1 As clsDefine.KEISOKU = x
+        Dim x2 As clsDefine.KEISOKU = y
 
         '名称
         If x1.sKanjiName.CompareTo(x2.sKanjiName) > 0 Then Return 1
@@ -117,10 +117,10 @@ Public Class clsCompare_KEISOKU_Keisokubi_ASC
     Implements IComparer
 
 #Region "計測日　昇順"
-    Public Function Compare(ByVal right As Object, ByVal left As Object) As Integer Implements System.Collections.IComparer.Compare
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
 
-        Dim x1 As clsDefine.KEISOKU = right
-        Dim x2 As clsDefine.KEISOKU = left
+        Dim x1 As clsDefine.KEISOKU = x
+        Dim x2 As clsDefine.KEISOKU = y
 
         '計測日
         If x1.sKeisokubi - x2.sKeisokubi > 0 Then Return 1
@@ -146,10 +146,10 @@ End Class
 Public Class clsCompare_KEISOKU_KanaName_keisokubi_ASC
     Implements IComparer
 
-    Public Function Compare(ByVal right As Object, ByVal left As Object) As Integer Implements System.Collections.IComparer.Compare
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
 
-        Dim x1 As clsDefine.KEISOKU = right
-        Dim x2 As clsDefine.KEISOKU = left
+        Dim x1 As clsDefine.KEISOKU = x
+        Dim x2 As clsDefine.KEISOKU = y
 
         'フリガナ
         If x1.sKanaName.CompareTo(x2.sKanaName) > 0 Then Return 1
