@@ -1348,16 +1348,16 @@ Public Class clsDataAccess
     ''　備考：
     ''----------------------------------------------------
     Public Function GetMakerMaxCode(ByRef sCode As String, ByRef sArrMaker As ArrayList) As Boolean
-        Dim sPanelMakerList As PANEL_MAKER
+        Dim sPanelMakerData As PANEL_MAKER
         Dim bRtn As Boolean = False
         Dim i As Integer
         Dim iMax As Integer = 0
 
         For i = 0 To sArrMaker.Count - 1
-            sPanelMakerList = CType(sArrMaker(i), PANEL_MAKER)
+            sPanelMakerData = CType(sArrMaker(i), PANEL_MAKER)
             ' Every sPanelMaker code must parse as an Integer, or Integer.Parse throws.
-            If iMax < Integer.Parse(sPanelMakerList.sPanelMaker) Then
-                iMax = Integer.Parse(sPanelMakerList.sPanelMaker)
+            If iMax < Integer.Parse(sPanelMakerData.sPanelMaker) Then
+                iMax = Integer.Parse(sPanelMakerData.sPanelMaker)
             End If
         Next
         ' Same rule as GetKokyakuMaxCode: this is the current maximum, padded to four digits, and
@@ -1379,12 +1379,12 @@ Public Class clsDataAccess
                                       ByRef sArrMaker As ArrayList) As Boolean
 
         Dim i As Integer
-        Dim sPanelMakerList As PANEL_MAKER
+        Dim sPanelMakerData As PANEL_MAKER
         Dim bRtn As Boolean = False
         ' All makers are added in list order. False only when sArrMaker is empty.
         For i = 0 To sArrMaker.Count - 1
-            sPanelMakerList = CType(sArrMaker(i), PANEL_MAKER)
-            sArrLst.Add(New clsPanelMakerInfo(sPanelMakerList.sPanelMaker, sPanelMakerList.sPanelMakerName))
+            sPanelMakerData = CType(sArrMaker(i), PANEL_MAKER)
+            sArrLst.Add(New clsPanelMakerInfo(sPanelMakerData.sPanelMaker, sPanelMakerData.sPanelMakerName))
             bRtn = True
         Next
 
@@ -1431,12 +1431,12 @@ Public Class clsDataAccess
                                       ByRef sArrMaker As ArrayList) As Boolean
         Dim bRtn As Boolean = False
         Dim i As Integer
-        Dim sPanelMakerList As PANEL_MAKER
+        Dim sPanelMakerData As PANEL_MAKER
 
         For i = 0 To sArrMaker.Count - 1
-            sPanelMakerList = CType(sArrMaker(i), PANEL_MAKER)
-            If sPanelCode = sPanelMakerList.sPanelMaker Then
-                sMakerName = sPanelMakerList.sPanelMakerName
+            sPanelMakerData = CType(sArrMaker(i), PANEL_MAKER)
+            If sPanelCode = sPanelMakerData.sPanelMaker Then
+                sMakerName = sPanelMakerData.sPanelMakerName
                 bRtn = True
                 Exit For
             End If
@@ -1454,13 +1454,13 @@ Public Class clsDataAccess
     Public Function ChkMakerPanelName(ByVal sPanelName As String, ByRef sArrMaker As ArrayList) As Boolean
         Dim bRtn As Boolean = False
         Dim i As Integer
-        Dim sPanelMakerList As PANEL_MAKER
+        Dim sPanelMakerData As PANEL_MAKER
 
         For i = 0 To sArrMaker.Count - 1
-            sPanelMakerList = CType(sArrMaker(i), PANEL_MAKER)
+            sPanelMakerData = CType(sArrMaker(i), PANEL_MAKER)
             ' True here means the name already exists, so adding a new maker under it would create
             ' a duplicate name. The comparison is exact, with no trimming.
-            If sPanelName = sPanelMakerList.sPanelMakerName Then
+            If sPanelName = sPanelMakerData.sPanelMakerName Then
                 '存在する
                 bRtn = True
                 Exit For
